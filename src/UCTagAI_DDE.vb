@@ -1,0 +1,18 @@
+Public Class UCTagAI_DDE
+    Public SelTag As clsTag
+
+    Private Sub UC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Any exception, such as SelTag being Nothing, is swallowed and leaves the remaining boxes
+        ' blank.
+        Try
+            txtHH.Text = SelTag.HH
+            txtLL.Text = SelTag.LL
+            txtUnit.Text = SelTag.Unit
+            txtUnitName.Text = SelTag.UnitName
+            txtStrdecimal.Text = SelTag.strdecimal
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+End Class
