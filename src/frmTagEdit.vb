@@ -66,7 +66,7 @@ Public Class frmTagEdit
             ShowUC()
 
             ' ConnStr holds a CommandList index, which is the ValueMember of cbCmdList.
-            cbCmdList.SelectedValue = SelTag.ConnStr
+            cbCmdList.SelectedValue = Convert.ChangeType(SelTag.ConnStr, CType(cbCmdList.DataSource, DataTable).Columns("index").DataType)
 
         Catch ex As Exception
 

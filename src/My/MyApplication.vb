@@ -10,6 +10,7 @@ Namespace My
                 End
             Else
                 modDataBase.NowDBName = Format(Now, "yyyy")
+                AddHandler modSys.MySystem.RecordEvents, AddressOf modDataBase.RecordEvents
                 modSys.GetMyIPAddress()
                 modTag.Load_TagList()
                 modDriver.Load_DriverList()

@@ -1,0 +1,57 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+<Collection("Program")>
+Public Class J01StartTests
+    <Fact>
+    Public Sub StartLoadsSettingsAndShowsTheMainWindow()
+        Dim Main = ProgramFixture.Main
+        Assert.EndsWith("試用版", Main.Text)
+        Assert.Equal("連線方式:ComRTU(COM1:9600,0,8,0)", Main.tsslblDriver.Text)
+        Assert.Equal("簡訊模式:GSM簡訊機", Main.tssSMSType.Text)
+        Assert.Equal(11, Main.dgvTagList.ColumnCount)
+        Assert.True(File.Exists(Path.Combine(Application.StartupPath, "His", Now.Year & ".mdb")))
+        Assert.True(DataLog.modDataBase.Get_DataTableHis("select * from Events" & Now.Year & " where msg='系統狀態' and State='啟動'", Now.Year).Rows.Count >= 1)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the real exe twice from a copy of the program folder: the first copy starts and logs
+    ''' its start, the second ends at once and logs nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub SecondCopyEndsAtOnce()
+        Dim Dir As String = Path.Combine(Path.GetTempPath, "DataLogCopy" & Process.GetCurrentProcess.Id)
+        Directory.CreateDirectory(Dir)
+        For Each F In Directory.GetFiles(Application.StartupPath).Where(Function(n) n.EndsWith(".exe") OrElse n.EndsWith(".dll") OrElse n.EndsWith(".sql") OrElse n.EndsWith(".mdb"))
+            File.Copy(F, Path.Combine(Dir, Path.GetFileName(F)), True)
+        Next
+        Dim First = StartCopy(Dir)
+        Try
+            Dim His As String = Path.Combine(Dir, "His", Now.Year & ".mdb")
+            Assert.True(ProgramFixture.WaitFor(Function() StartEvents(His) = 1, 60))
+            Dim Second = StartCopy(Dir)
+            Assert.True(Second.WaitForExit(20000))
+            Assert.False(First.HasExited)
+            Assert.Equal(1, StartEvents(His))
+        Finally
+            If Not First.HasExited Then First.Kill()
+        End Try
+    End Sub
+
+    Private Shared Function StartCopy(ByVal Dir As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", "DataLog.exe") With {.WorkingDirectory = Dir, .UseShellExecute = False})
+    End Function
+
+    Private Shared Function StartEvents(ByVal His As String) As Integer
+        Try
+            Using Conn As New SqliteConnection("Data Source=" & His)
+                Conn.Open()
+                Using Cmd As New SqliteCommand("select count(*) from Events" & Now.Year & " where msg='系統狀態' and State='啟動'", Conn)
+                    Return CInt(Cmd.ExecuteScalar())
+                End Using
+            End Using
+        Catch ex As Exception
+            Return -1
+        End Try
+    End Function
+End Class

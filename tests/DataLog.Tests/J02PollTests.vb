@@ -1,0 +1,117 @@
+Imports System.IO
+
+<Collection("Program")>
+Public Class J02PollTests
+    Shared ReadOnly RegFile As String = Path.Combine(Application.StartupPath, "registers.txt")
+
+    ''' <summary>Opens 通訊命令編輯 from the menu, runs the action on the form and returns the MsgBox texts.</summary>
+    Friend Shared Function CmdEdit(ByVal Action As Action(Of DataLog.frmCmdEdit_ModbusRTU)) As List(Of String)
+        Return ProgramFixture.OnUIMsg(Sub()
+                                          ProgramFixture.Main.ToolStripMenuItem4.PerformClick()
+                                          Dim F = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
+                                          Action(F)
+                                          F.Close()
+                                      End Sub)
+    End Function
+
+    Friend Shared Sub Fill(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Desc As String, ByVal Fn As Integer, ByVal Address As Integer, ByVal Length As Integer)
+        F.txtDescName.Text = Desc
+        F.txtSlaveID.Text = "1"
+        F.cbFunction.SelectedIndex = Fn - 1
+        F.txtAddress.Text = Address
+        F.txtLength.Text = Length
+    End Sub
+
+    ''' <summary>Picks the command in the list as a click does, so the fields show it.</summary>
+    Friend Shared Sub Pick(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Index As String)
+        F.ListBox1.SelectedIndex = F.ListBox1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CStr(r("index")) = Index)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Status() As String
+        Dim S As String = Nothing
+        ProgramFixture.OnUI(Sub() S = ProgramFixture.Main.tssConnState.Text & "/" & ProgramFixture.Main.tssConnState.BackColor.Name)
+        Return S
+    End Function
+
+    <Fact>
+    Public Sub RegistersReachTheTagsAndTheGridAndASilentDeviceShowsOffline()
+        File.WriteAllLines(RegFile, {"100=1234", "101=5"})
+        Dim Idx As String = Nothing, AI As DataLog.clsTag = Nothing, DI As DataLog.clsTag = Nothing
+        Assert.Equal({"新增完成!"}, CmdEdit(Sub(F)
+                                             Fill(F, "J02讀取", 3, 100, 2)
+                                             F.btnNew.PerformClick()
+                                             Idx = F.lblCmdID.Text
+                                         End Sub))
+        Try
+            AI = ProgramFixture.AddTag("J02類比", "AI", "100")
+            DI = ProgramFixture.AddTag("J02數位", "DI", "101", Bit:=2)
+            Assert.Equal({Idx, Idx}, {AI.ConnStr, DI.ConnStr})
+            Dim Cell = Function(T As DataLog.clsTag)
+                           Dim V As Object = Nothing
+                           ProgramFixture.OnUI(Sub() V = ProgramFixture.Main.dgvTagList.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = T.ID).Cells(10).Value)
+                           Return CStr(V)
+                       End Function
+            Assert.True(ProgramFixture.WaitFor(Function() Cell(AI) = "1234" AndAlso Cell(DI) = "1", 10))
+            Assert.Equal("連線/Green", Status)
+            Assert.True(ProgramFixture.WaitFor(Function() ProgramFixture.Main.TXRXState.Text = "Rx", 5))
+            File.WriteAllLines(RegFile, {"100=4321", "101=0"})
+            Assert.True(ProgramFixture.WaitFor(Function() AI.TagValue = "4321" AndAlso DI.TagValue = "0" AndAlso Cell(AI) = "4321", 10))
+            ' 200 registers is beyond what a Modbus device serves in one reply: it answers with an
+            ' exception, never with the expected reply, and the status bar turns 離線.
+            Assert.Equal({"儲存完成!"}, CmdEdit(Sub(F)
+                                                 Pick(F, Idx)
+                                                 F.txtLength.Text = "200"
+                                                 F.btnSave.PerformClick()
+                                             End Sub))
+            Assert.True(ProgramFixture.WaitFor(Function() Status() = "離線/Red", 10))
+        Finally
+            If AI IsNot Nothing Then ProgramFixture.DeleteTag(AI)
+            If DI IsNot Nothing Then ProgramFixture.DeleteTag(DI)
+            CmdEdit(Sub(F)
+                        Pick(F, Idx)
+                        F.btnDel.PerformClick()
+                    End Sub)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Decodes a register reply through clsComRTU.GetTagValue: Regs are the registers from the
+    ''' command's start address 100, Offset the tag's address past it.
+    ''' </summary>
+    <Theory>
+    <InlineData("Int16", "FFFE", 0, 1, "0", "-2")>
+    <InlineData("UInt32", "0001,0002", 0, 1, "0", "65538")>
+    <InlineData("UInt16", "0000,04D2", 1, 10, "0.0", "123.4")>
+    <InlineData("Float", "0000,3FC0", 0, 1, "0.00", "1.50")>
+    <InlineData("Float Inverse", "3FC0,0000", 0, 1, "0.00", "1.50")>
+    Public Sub GetTagValueDecodesEachDataType(ByVal DataType As String, ByVal Regs As String, ByVal Offset As Integer, ByVal Unit As Single, ByVal Dec As String, ByVal Expected As String)
+        Dim Tag As New DataLog.clsTag With {.ID = "1", .TagName = 100 + Offset, .DataType = DataType, .Unit = Unit, .strdecimal = Dec}
+        Assert.Equal(Expected, Decode(Regs, Tag))
+    End Sub
+
+    <Fact>
+    Public Sub GetTagValueTakesBitLengthOfTheRegister()
+        Dim Bit2 As New DataLog.clsTag With {.ID = "1", .TagName = "101", .DataType = "Bit", .Length = 2, .Unit = 1}
+        Dim Bit1 As New DataLog.clsTag With {.ID = "2", .TagName = "101", .DataType = "Bit", .Length = 1, .Unit = 1, .TagValue = "-"}
+        Decode("0000,0005", Bit2, Bit1)
+        Assert.Equal({"1", "0"}, {Bit2.TagValue, Bit1.TagValue})
+    End Sub
+
+    Private Shared Function Decode(ByVal Regs As String, ByVal ParamArray Tags() As DataLog.clsTag) As String
+        Dim Words() As String = Regs.Split(","c)
+        Dim Driver As New DataLog.clsComRTU
+        Driver.Add_Command("7", "01,03,00,64,00," & Hex(Words.Length).PadLeft(2, "0"c))
+        Dim Reply() As Byte = Driver.ReceivedCollection("7")
+        Reply(0) = 1 : Reply(1) = 3 : Reply(2) = Words.Length * 2
+        For i As Integer = 0 To Words.Length - 1
+            Reply(3 + i * 2) = Convert.ToByte(Words(i).Substring(0, 2), 16)
+            Reply(4 + i * 2) = Convert.ToByte(Words(i).Substring(2, 2), 16)
+        Next
+        For Each T In Tags
+            Driver.MyTagList("7").Add(T, T.ID)
+        Next
+        Driver.GetTagValue(1)
+        Return Tags(0).TagValue
+    End Function
+End Class

@@ -1,0 +1,98 @@
+Imports System.Reflection
+
+<Collection("Program")>
+Public Class J07J09J11SetTests
+    ''' <summary>Opens 連線設定 from the menu, checks the panel, saves the given Timeout and PollTime.</summary>
+    Private Function SetDriverTimes(ByVal Timeout As String, ByVal Poll As String) As List(Of String)
+        Return ProgramFixture.OnUIMsg(Sub()
+                                          ProgramFixture.Main.連線設定ToolStripMenuItem.PerformClick()
+                                          Dim F = DataLog.My.MyProject.Forms.frmDriverSet
+                                          Dim P As DataLog.UCComPortSet = F.GroupBox1.Controls(0)
+                                          Assert.Equal({"COM1", "9600", "None", "8", "1"}, {P.cbComPort.Text, P.cbBaudRate.Text, P.cbParity.Text, P.cbDataBits.Text, P.cbStopBits.Text})
+                                          Assert.Equal(CStr(DataLog.modSys.MyDriver.PollTime), P.txtPollTime.Text)
+                                          P.txtTimeout.Text = Timeout
+                                          P.txtPollTime.Text = Poll
+                                          F.btnSet.PerformClick()
+                                      End Sub)
+    End Function
+
+    <Fact>
+    Public Sub J07DriverSetShowsTheSerialSettingsAndSavesTimes()
+        Try
+            Assert.Equal({"設定完成"}, SetDriverTimes("1500", "400"))
+            Dim Row = ProgramFixture.SysRows("select * from DriverList where ID=1").Rows(0)
+            Assert.Equal({1500, 400}, {CInt(Row("TimeOut")), CInt(Row("PollTime"))})
+            Assert.Equal({1500, 400}, {DataLog.modSys.MyDriver.TimeOut, DataLog.modSys.MyDriver.PollTime})
+            Assert.Equal("連線方式:ComRTU(COM1:9600,0,8,0)", ProgramFixture.Main.tsslblDriver.Text)
+        Finally
+            SetDriverTimes("1000", "300")
+        End Try
+    End Sub
+
+    ''' <summary>Opens 簡訊設定 from the menu, checks the shown port and saves Port.</summary>
+    Private Function SetSMSPort(ByVal Port As String, ByVal Shown As String) As List(Of String)
+        Return ProgramFixture.OnUIMsg(Sub()
+                                          ProgramFixture.Main.tssSMSType.Text = ""
+                                          ProgramFixture.Main.簡訊設定ToolStripMenuItem.PerformClick()
+                                          Dim F = DataLog.My.MyProject.Forms.frmSMSSet
+                                          Dim P As DataLog.UCSMSSet = F.GroupBox1.Controls(0)
+                                          If Shown IsNot Nothing Then Assert.Equal({"GSM簡訊機", Shown}, {F.cbSMSList.Text, P.cbPort.Text})
+                                          P.cbPort.Text = Port
+                                          F.btnSet.PerformClick()
+                                      End Sub)
+    End Function
+
+    <Fact>
+    Public Sub J09SMSSetSavesSenderAndPort()
+        Try
+            Assert.Equal({"設定成功!"}, SetSMSPort("COM3", "COM2"))
+            Assert.Equal("COM3", ProgramFixture.SysRows("select Port from SMSList where SMSType='GSM'").Rows(0)(0))
+            Assert.Equal("GSM", ProgramFixture.SysRows("select SMSType from SysSet").Rows(0)(0))
+            Assert.Equal("簡訊模式:GSM簡訊機", ProgramFixture.Main.tssSMSType.Text)
+        Finally
+            SetSMSPort("COM2", Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J11TagEditAddsSavesAndDeletesAIAndDITags()
+        Dim AI = ProgramFixture.AddTag("J11類比", "AI", "3", HH:=80, LL:=5, DataType:="Int16")
+        Dim DI = ProgramFixture.AddTag("J11數位", "DI", "4", Bit:=2)
+        Dim GridRow = Function(T As DataLog.clsTag)
+                          Dim R As DataGridViewRow = Nothing
+                          ProgramFixture.OnUI(Sub() R = ProgramFixture.Main.dgvTagList.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(g) CStr(g.Cells(0).Value) = T.ID))
+                          Return R
+                      End Function
+        Dim DBRow = Function(T As DataLog.clsTag) ProgramFixture.SysRows("select * from TagList where [index]=" & CInt(T.ID)).Rows
+        Try
+            Assert.Equal({"AI", "Int16", "3", "80"}, {DBRow(AI)(0)("DataMode"), DBRow(AI)(0)("DataType"), DBRow(AI)(0)("TagName"), CStr(DBRow(AI)(0)("HH"))})
+            Assert.Equal({"DI", "Bit", "4", "2", "OFF/ON"}, {DBRow(DI)(0)("DataMode"), DBRow(DI)(0)("DataType"), DBRow(DI)(0)("TagName"), CStr(DBRow(DI)(0)("Length")), DBRow(DI)(0)("UnitName")})
+            Assert.Same(AI, DataLog.modTag.Taglist(AI.ID))
+            Assert.NotNull(GridRow(DI))
+            ' Save: pick the AI tag in the list, its panel shows its values, a new HH goes everywhere.
+            Dim Msgs = ProgramFixture.OnUIMsg(Sub()
+                                                  Dim F = DataLog.My.MyProject.Forms.frmTagEdit
+                                                  F.Dispose()
+                                                  F = DataLog.My.MyProject.Forms.frmTagEdit
+                                                  F.Show()
+                                                  F.ListBox1.SelectedIndex = F.ListBox1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CStr(r("index")) = AI.ID)
+                                                  GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+                                                  Dim P As DataLog.UCTagAI = F.GroupBox1.Controls(0)
+                                                  Assert.Equal({"3", "Int16", "80", "5"}, {P.txtTagName.Text, P.cbDataType.Text, P.txtHH.Text, P.txtLL.Text})
+                                                  P.txtHH.Text = "90"
+                                                  F.btnSave.PerformClick()
+                                                  F.Close()
+                                              End Sub)
+            Assert.Equal({"儲存成功!"}, Msgs)
+            Assert.Equal(90.0!, AI.HH)
+            Assert.Equal("90", CStr(DBRow(AI)(0)("HH")))
+            Assert.Equal("90", CStr(GridRow(AI).Cells(6).Value))
+        Finally
+            ProgramFixture.DeleteTag(AI)
+            ProgramFixture.DeleteTag(DI)
+        End Try
+        Assert.Equal(0, DBRow(AI).Count)
+        Assert.False(DataLog.modTag.Taglist.Contains(DI.ID))
+        Assert.Null(GridRow(DI))
+    End Sub
+End Class

@@ -1,0 +1,55 @@
+<Collection("Program")>
+Public Class J08CommandTests
+    Private Shared Function Rows() As DataTable
+        Return ProgramFixture.SysRows("select * from CommandList order by [Index]")
+    End Function
+
+    Private Shared Function CommandStr(ByVal Index As String) As String
+        Return Rows.Rows.Cast(Of DataRow).First(Function(r) CStr(r("Index")) = Index)("CommandStr")
+    End Function
+
+    <Fact>
+    Public Sub NewSaveDeleteReachCommandListAndTheRunningDriver()
+        Dim Driver As DataLog.clsComRTU = DataLog.modSys.MyDriver
+        Dim Added As New List(Of String)
+        Try
+            ' The trial takes 2 commands in all; the third gets the trial message.
+            Do While Rows.Rows.Count < 2
+                Assert.Equal({"新增完成!"}, J02PollTests.CmdEdit(Sub(F)
+                                                                  J02PollTests.Fill(F, "J08命令", 4, 10, 3)
+                                                                  F.btnNew.PerformClick()
+                                                                  Added.Add(F.lblCmdID.Text)
+                                                              End Sub))
+            Loop
+            Assert.Equal({"Demo版只能增加2筆命令~購買正式版才能無限增加"}, J02PollTests.CmdEdit(Sub(F) F.btnNew.PerformClick()))
+            Assert.Equal(2, Rows.Rows.Count)
+            Dim Idx As String = Added(0)
+            Assert.Equal("01,04,00,0A,00,03", CommandStr(Idx))
+            Dim Sent() As Byte = Driver.CommandCollection(Idx)
+            Assert.Equal(New Byte() {1, 4, 0, 10, 0, 3}, Sent.Take(6).ToArray)
+            Assert.True(DataLog.modMosbus.ChkCRC16(Sent))
+
+            Assert.Equal({"儲存完成!"}, J02PollTests.CmdEdit(Sub(F)
+                                                              J02PollTests.Pick(F, Idx)
+                                                              Assert.Equal({"J08命令", "10", "3"}, {F.txtDescName.Text, F.txtAddress.Text, F.txtLength.Text})
+                                                              F.txtAddress.Text = "300"
+                                                              F.txtLength.Text = "5"
+                                                              F.btnSave.PerformClick()
+                                                          End Sub))
+            Assert.Equal("01,04,01,2C,00,05", CommandStr(Idx))
+            Assert.Equal(New Byte() {1, 4, 1, &H2C, 0, 5}, CType(Driver.CommandCollection(Idx), Byte()).Take(6).ToArray)
+            Assert.Equal(5 * 2 + 5, Driver.ReceivedCollection(Idx).Length)
+        Finally
+            For Each Idx In Added
+                Assert.Equal({"刪除完成!"}, J02PollTests.CmdEdit(Sub(F)
+                                                                  J02PollTests.Pick(F, Idx)
+                                                                  F.btnDel.PerformClick()
+                                                              End Sub))
+            Next
+        End Try
+        For Each Idx In Added
+            Assert.False(Rows.Rows.Cast(Of DataRow).Any(Function(r) CStr(r("Index")) = Idx))
+            Assert.False(Driver.CommandCollection.Contains(Idx) OrElse Driver.ReceivedCollection.Contains(Idx) OrElse Driver.MyTagList.Contains(Idx))
+        Next
+    End Sub
+End Class

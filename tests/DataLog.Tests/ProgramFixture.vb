@@ -1,0 +1,148 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts DataLog once for every test the way the exe does, through My.Application.Run
+''' (MyApplication_Startup, then frmMain), on a UI thread of its own. Application.StartupPath is
+''' the test output folder, where the build leaves a fresh DataLog.mdb.
+''' </summary>
+Public Class ProgramFixture
+    Public Shared Main As DataLog.frmMain
+
+    Public Sub New()
+        If Main IsNot Nothing Then Exit Sub
+        Dim UI As New Thread(Sub() DataLog.My.MyProject.Application.Run(New String() {}))
+        UI.SetApartmentState(ApartmentState.STA)
+        UI.IsBackground = True
+        UI.Start()
+        If Not WaitFor(Function() Application.OpenForms.OfType(Of DataLog.frmMain).Any(Function(f) f.Visible), 60) Then
+            Throw New TimeoutException("frmMain did not show")
+        End If
+        Main = Application.OpenForms.OfType(Of DataLog.frmMain).First
+        If SysRows("select * from CommandList").Rows.Count = 0 Then AddCommand("J00讀取", 3, 0, 10)
+    End Sub
+
+    ''' <summary>
+    ''' Adds a Modbus command through 通訊命令編輯 (frmCmdEdit_ModbusRTU's 新增), as a user does. The
+    ''' fixture keeps one, function 03 on registers 0 to 9, for the tags the tests add.
+    ''' </summary>
+    Public Shared Function AddCommand(ByVal Desc As String, ByVal FunctionCode As Integer, ByVal Address As Integer, ByVal Length As Integer) As List(Of String)
+        Return OnUIMsg(Sub()
+                           Dim F As DataLog.frmCmdEdit_ModbusRTU = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
+                           F.Dispose()
+                           F = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
+                           F.Show()
+                           F.txtDescName.Text = Desc
+                           F.txtSlaveID.Text = "1"
+                           F.cbFunction.SelectedIndex = FunctionCode - 1
+                           F.txtAddress.Text = Address
+                           F.txtLength.Text = Length
+                           F.btnNew.PerformClick()
+                           F.Close()
+                       End Sub)
+    End Function
+
+    ''' <summary>Runs the action on the program's UI thread, where its default form instances live.</summary>
+    Public Shared Sub OnUI(ByVal Action As Action)
+        Main.Invoke(Action)
+    End Sub
+
+    ''' <summary>Runs the action on the UI thread, closes every MsgBox it opens and returns their texts.</summary>
+    Public Shared Function OnUIMsg(ByVal Action As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        OnUI(Sub()
+                 Dim Closer As New System.Windows.Forms.Timer With {.Interval = 100}
+                 AddHandler Closer.Tick, Sub()
+                                             For Each Box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                                 Texts.Add(Box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
+                                                 Box.Close()
+                                             Next
+                                         End Sub
+                 Closer.Start()
+                 Try
+                     Action()
+                 Finally
+                     Closer.Dispose()
+                 End Try
+             End Sub)
+        Return Texts
+    End Function
+
+    Public Shared Function WaitFor(ByVal Condition As Func(Of Boolean), ByVal Seconds As Double) As Boolean
+        Dim Until As Date = Now.AddSeconds(Seconds)
+        Do
+            If Condition() Then Return True
+            Thread.Sleep(50)
+        Loop While Now < Until
+        Return Condition()
+    End Function
+
+    ''' <summary>Rows of a query on DataLog.mdb.</summary>
+    Public Shared Function SysRows(ByVal Sql As String) As DataTable
+        Return DataLog.modDataBase.Get_DataTableSys(Sql)
+    End Function
+
+    ''' <summary>
+    ''' Adds a tag through 測點設定 (frmTagEdit's 新增) the way a user does, and returns it. Mode is
+    ''' "AI" or "DI"; for DI, Address is the register and Bit the bit.
+    ''' </summary>
+    Public Shared Function AddTag(ByVal Desc As String, ByVal Mode As String, ByVal Address As String, Optional ByVal HH As Single = 100, Optional ByVal LL As Single = 0, Optional ByVal AlarmYN As Boolean = False, Optional ByVal SMSYN As Boolean = False, Optional ByVal DataType As String = "UInt16", Optional ByVal Bit As Integer = 0, Optional ByVal Delay As Integer = 0) As DataLog.clsTag
+        Dim Before As Integer = DataLog.modTag.Taglist.Count
+        OnUIMsg(Sub()
+                    Dim F As DataLog.frmTagEdit = DataLog.My.MyProject.Forms.frmTagEdit
+                    F.Dispose()
+                    F = DataLog.My.MyProject.Forms.frmTagEdit
+                    F.Show()
+                    If F.cbCmdList.Items.Count > 0 Then F.cbCmdList.SelectedIndex = 0
+                    F.txtDescName.Text = Desc
+                    F.chkAlarmYN.Checked = AlarmYN
+                    F.chkSMSYN.Checked = SMSYN
+                    F.txtAlarmDelayTime.Text = Delay
+                    F.cbDataMode.Text = Mode
+                    F.ShowUC()
+                    If Mode = "AI" Then
+                        Dim Panel As DataLog.UCTagAI = F.GroupBox1.Controls(0)
+                        Panel.txtTagName.Text = Address
+                        Panel.txtHH.Text = HH
+                        Panel.txtLL.Text = LL
+                        Panel.txtUnit.Text = "1"
+                        Panel.txtUnitName.Text = ""
+                        Panel.txtStrdecimal.Text = "0"
+                        Panel.cbDataType.Text = DataType
+                    Else
+                        Dim Panel As DataLog.UCTagDI = F.GroupBox1.Controls(0)
+                        Panel.txtTagName.Text = Address
+                        Panel.cbAlarmMode.Text = "ON"
+                        Panel.cbBit.Text = Bit
+                        Panel.txtOFFUnitName.Text = "OFF"
+                        Panel.txtONUnitName.Text = "ON"
+                    End If
+                    F.btnNew.PerformClick()
+                    F.Close()
+                End Sub)
+        If DataLog.modTag.Taglist.Count = Before Then Throw New InvalidOperationException("測點新增失敗")
+        Return DataLog.modTag.Taglist(DataLog.modTag.Taglist.Count)
+    End Function
+
+    ''' <summary>Deletes a tag through 測點設定 (frmTagEdit's 刪除).</summary>
+    Public Shared Sub DeleteTag(ByVal Tag As DataLog.clsTag)
+        OnUIMsg(Sub()
+                    Dim F As DataLog.frmTagEdit = DataLog.My.MyProject.Forms.frmTagEdit
+                    F.Dispose()
+                    F = DataLog.My.MyProject.Forms.frmTagEdit
+                    F.Show()
+                    For i As Integer = 0 To F.ListBox1.Items.Count - 1
+                        If CStr(F.ListBox1.Items(i)("index")) = Tag.ID Then F.ListBox1.SelectedIndex = i
+                    Next
+                    F.btnDel.PerformClick()
+                    F.Close()
+                End Sub)
+    End Sub
+End Class
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
