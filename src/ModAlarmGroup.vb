@@ -62,8 +62,8 @@ Module modAlarmGroup
     End Function
 
     ''' <summary>
-    ''' Handlers are detached first. If a key in AlarmStr is not in Taglist, the loop stops and the
-    ''' update and event below do not run.
+    ''' Handlers are detached first. An empty AlarmStr leaves the group with no alarms. If a key in
+    ''' AlarmStr is not in Taglist, the loop stops and the update and event below do not run.
     ''' </summary>
     Public Sub SaveAlarmGroupAlarm(ByVal ID As String, ByVal AlarmStr As String, ByVal LoginName As String)
         Try
@@ -72,7 +72,7 @@ Module modAlarmGroup
             Dim I As Short
             AlarmGroup.RemoveAlarmHandler()
             For I = 0 To aryAlarmStr.Length - 1
-                AlarmGroup.AddAlarmHandler(Taglist.Item(aryAlarmStr(I)))
+                If AlarmStr <> "" Then AlarmGroup.AddAlarmHandler(Taglist.Item(aryAlarmStr(I)))
             Next I
             ' Doubling single quotes keeps the value inside the SQL string literal.
             CommExcuteSys("update AlarmGroupList set AlarmStr='" & Replace(AlarmStr, "'", "''") & "' where ID=" & ID)

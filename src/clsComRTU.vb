@@ -59,9 +59,14 @@ Public Class clsComRTU
                 Case 3, 4
                     ReDim data1(RegNumber * 2 - 1 + 5)
             End Select
-            ' A Collection item can't be reassigned by key, so it is removed and added again.
+            ' A Collection item can't be reassigned by key, so it is removed and added again at
+            ' its place, which ReadValue indexes in step with CommandCollection.
+            Dim p As Integer = 1
+            While ReceivedCollection(p) IsNot ReceivedCollection(ID)
+                p += 1
+            End While
             ReceivedCollection.Remove(ID)
-            ReceivedCollection.Add(data1, ID)
+            If p > ReceivedCollection.Count Then ReceivedCollection.Add(data1, ID) Else ReceivedCollection.Add(data1, ID, p)
         Catch ex As Exception
         End Try
     End Sub

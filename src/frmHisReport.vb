@@ -86,8 +86,8 @@ Public Class frmHisReport
                     ii = 0
                 Else
                     ReDim Preserve TagDesc(0 To TagDesc.Length + TagDescTmp.Length - 1)
-                    ReDim Preserve TagDescHH(0 To TagDesc.Length + TagDescTmp.Length - 1)
-                    ReDim Preserve TagDescLL(0 To TagDesc.Length + TagDescTmp.Length - 1)
+                    ReDim Preserve TagDescHH(0 To TagDescHH.Length + TagDescTmp.Length - 1)
+                    ReDim Preserve TagDescLL(0 To TagDescLL.Length + TagDescTmp.Length - 1)
                 End If
                 For iii = 0 To TagDescTmp.Length - 1
                     TagDesc(ii + iii) = Taglist(TagDescTmp(iii)).DescName

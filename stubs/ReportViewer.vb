@@ -69,7 +69,7 @@ Namespace Global.Microsoft.Reporting.WinForms
         Public Property ZoomMode As ZoomMode
         Public Property LocalReport As New LocalReport
         Private ParamLine As New Label With {.Dock = DockStyle.Top, .Height = 24}
-        Private Grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells}
+        Private Grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
 
         Public Sub New()
             Controls.Add(Grid)
@@ -99,6 +99,7 @@ Namespace Global.Microsoft.Reporting.WinForms
                 For Each Row As DataRow In DT.Rows
                     Grid.Rows.Add(Fields.Select(Function(f) Row(f.Value)).ToArray)
                 Next
+                Grid.AutoResizeColumns()
             Next
         End Sub
     End Class

@@ -15,8 +15,9 @@ Public Class J01StartTests
     End Sub
 
     ''' <summary>
-    ''' Runs the real exe twice from a copy of the program folder: the first copy starts and logs
-    ''' its start, the second ends at once and logs nothing.
+    ''' Runs the real exe twice from a copy of the program folder, through the runtime named DataLog
+    ''' that stubs/run puts on PATH: the first copy starts and logs its start, the second ends at
+    ''' once and logs nothing.
     ''' </summary>
     <Fact>
     Public Sub SecondCopyEndsAtOnce()
@@ -35,11 +36,13 @@ Public Class J01StartTests
             Assert.Equal(1, StartEvents(His))
         Finally
             If Not First.HasExited Then First.Kill()
+            First.WaitForExit()
+            Directory.Delete(Dir, True)
         End Try
     End Sub
 
     Private Shared Function StartCopy(ByVal Dir As String) As Process
-        Return Process.Start(New ProcessStartInfo("mono", "DataLog.exe") With {.WorkingDirectory = Dir, .UseShellExecute = False})
+        Return Process.Start(New ProcessStartInfo("DataLog", "DataLog.exe") With {.WorkingDirectory = Dir, .UseShellExecute = False})
     End Function
 
     Private Shared Function StartEvents(ByVal His As String) As Integer

@@ -34,19 +34,18 @@ Public Class J02PollTests
         Return S
     End Function
 
+    ''' <summary>
+    ''' Tags on the fixture's command (03, registers 0 to 9) take the registers the device holds; a
+    ''' command for more registers than a device serves gets no valid reply and the status bar
+    ''' turns 離線.
+    ''' </summary>
     <Fact>
     Public Sub RegistersReachTheTagsAndTheGridAndASilentDeviceShowsOffline()
-        File.WriteAllLines(RegFile, {"100=1234", "101=5"})
-        Dim Idx As String = Nothing, AI As DataLog.clsTag = Nothing, DI As DataLog.clsTag = Nothing
-        Assert.Equal({"新增完成!"}, CmdEdit(Sub(F)
-                                             Fill(F, "J02讀取", 3, 100, 2)
-                                             F.btnNew.PerformClick()
-                                             Idx = F.lblCmdID.Text
-                                         End Sub))
+        File.WriteAllLines(RegFile, {"7=1234", "8=5"})
+        Dim AI As DataLog.clsTag = Nothing, DI As DataLog.clsTag = Nothing, Idx As String = Nothing
         Try
-            AI = ProgramFixture.AddTag("J02類比", "AI", "100")
-            DI = ProgramFixture.AddTag("J02數位", "DI", "101", Bit:=2)
-            Assert.Equal({Idx, Idx}, {AI.ConnStr, DI.ConnStr})
+            AI = ProgramFixture.AddTag("J02類比", "AI", "7")
+            DI = ProgramFixture.AddTag("J02數位", "DI", "8", Bit:=2)
             Dim Cell = Function(T As DataLog.clsTag)
                            Dim V As Object = Nothing
                            ProgramFixture.OnUI(Sub() V = ProgramFixture.Main.dgvTagList.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = T.ID).Cells(10).Value)
@@ -55,23 +54,22 @@ Public Class J02PollTests
             Assert.True(ProgramFixture.WaitFor(Function() Cell(AI) = "1234" AndAlso Cell(DI) = "1", 10))
             Assert.Equal("連線/Green", Status)
             Assert.True(ProgramFixture.WaitFor(Function() ProgramFixture.Main.TXRXState.Text = "Rx", 5))
-            File.WriteAllLines(RegFile, {"100=4321", "101=0"})
+            File.WriteAllLines(RegFile, {"7=4321", "8=0"})
             Assert.True(ProgramFixture.WaitFor(Function() AI.TagValue = "4321" AndAlso DI.TagValue = "0" AndAlso Cell(AI) = "4321", 10))
-            ' 200 registers is beyond what a Modbus device serves in one reply: it answers with an
-            ' exception, never with the expected reply, and the status bar turns 離線.
-            Assert.Equal({"儲存完成!"}, CmdEdit(Sub(F)
-                                                 Pick(F, Idx)
-                                                 F.txtLength.Text = "200"
-                                                 F.btnSave.PerformClick()
+            Assert.Equal({"新增完成!"}, CmdEdit(Sub(F)
+                                                 Fill(F, "J02過長", 3, 0, 200)
+                                                 F.btnNew.PerformClick()
+                                                 Idx = F.lblCmdID.Text
                                              End Sub))
             Assert.True(ProgramFixture.WaitFor(Function() Status() = "離線/Red", 10))
         Finally
             If AI IsNot Nothing Then ProgramFixture.DeleteTag(AI)
             If DI IsNot Nothing Then ProgramFixture.DeleteTag(DI)
-            CmdEdit(Sub(F)
-                        Pick(F, Idx)
-                        F.btnDel.PerformClick()
-                    End Sub)
+            If Idx IsNot Nothing Then CmdEdit(Sub(F)
+                                                  Pick(F, Idx)
+                                                  F.btnDel.PerformClick()
+                                              End Sub)
+            File.Delete(RegFile)
         End Try
     End Sub
 

@@ -29,6 +29,7 @@ Public Class J04SmsTests
             Assert.False(SmsCheck.Sent("+886912345678", Text))
         Finally
             Pair.Kill()
+            Directory.Delete(Dir, True)
         End Try
     End Sub
 End Class

@@ -30,9 +30,12 @@ Public Class J06J16MainWindowTests
         Assert.False(Main.IsDisposed)
         ProgramFixture.OnUI(DoubleClick)
         Assert.True(Main.Visible)
-        ProgramFixture.OnUI(Sub() Main.WindowState = FormWindowState.Minimized)
-        Assert.False(Main.Visible)
+        ' The window manager ignores a minimize that comes before it has mapped the window again.
+        Assert.True(ProgramFixture.WaitFor(Function()
+                                               ProgramFixture.OnUI(Sub() Main.WindowState = FormWindowState.Minimized)
+                                               Return ProgramFixture.WaitFor(Function() Not Main.Visible, 1)
+                                           End Function, 20))
         ProgramFixture.OnUI(DoubleClick)
-        Assert.True(Main.Visible)
+        Assert.True(ProgramFixture.WaitFor(Function() Main.Visible, 10))
     End Sub
 End Class

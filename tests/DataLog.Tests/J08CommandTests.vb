@@ -39,6 +39,13 @@ Public Class J08CommandTests
             Assert.Equal("01,04,01,2C,00,05", CommandStr(Idx))
             Assert.Equal(New Byte() {1, 4, 1, &H2C, 0, 5}, CType(Driver.CommandCollection(Idx), Byte()).Take(6).ToArray)
             Assert.Equal(5 * 2 + 5, Driver.ReceivedCollection(Idx).Length)
+            ' Saving the first of two commands keeps its reply buffer first, where ReadValue looks.
+            Dim First As String = CStr(Rows.Rows(0)("Index"))
+            Assert.Equal({"儲存完成!"}, J02PollTests.CmdEdit(Sub(F)
+                                                              J02PollTests.Pick(F, First)
+                                                              F.btnSave.PerformClick()
+                                                          End Sub))
+            Assert.Same(Driver.ReceivedCollection(First), Driver.ReceivedCollection(1))
         Finally
             For Each Idx In Added
                 Assert.Equal({"刪除完成!"}, J02PollTests.CmdEdit(Sub(F)

@@ -4,7 +4,7 @@ Imports System.Reflection
 Public Class J12AlarmGroupTests
     <Fact>
     Public Sub NamePhonesAndAlarmsAreSavedAndLoggedAndTheTestSmsIsSent()
-        Dim Tag = ProgramFixture.AddTag("J12警報", "AI", "0")
+        Dim Tag = ProgramFixture.AddTag("J12警報", "AI", "91")
         Dim Group As DataLog.clsAlarmGroup = DataLog.modAlarmGroup.AlarmGroupList(1)
         Dim OldName As String = Group.GroupName, Name As String = "J12群組" & Now.Ticks Mod 100000
         Dim F As DataLog.frmAlarmGroupSet_GSM = Nothing

@@ -50,6 +50,7 @@ Public Class J14J15ReportTests
         Assert.Equal("SelDate: " & (Y - 1) & "/12/31~" & Format(Today, "yyyy/MM/dd"), Line)
         Assert.Equal("選擇日期範圍無資料!", Assert.Single(Search(False, Today, "J14無此警報")))
         Assert.Empty(Rows)
+        ProgramFixture.OnUI(Sub() DataLog.My.MyProject.Forms.frmReport1.Close())
     End Sub
 
     <Fact>
@@ -117,8 +118,8 @@ Public Class J14J15ReportTests
             Assert.Empty(Search("數值報表", "Avg", "5分", False))
             Assert.Equal(Of String)({Bucket("yyyy/MM/dd HH:mm", 0, 4), Bucket("yyyy/MM/dd HH:mm", 5, 10)}, Rows)
             Assert.Contains("FieldName: J15測點1, J15測點2", Line)
-            Assert.Contains("HH: 51, 52", Line)
-            Assert.Contains("LL: 1, 2", Line)
+            Assert.Contains("HH: 51, 52   ", Line)
+            Assert.EndsWith("LL: 1, 2", Line)
             Search("趨勢圖報表", "Max", "10分", False)
             Assert.Equal(Of String)({Bucket("yyyy/MM/dd HH:mm", 0, 10)}, Rows)
             Assert.DoesNotContain("HH:", Line)
@@ -127,6 +128,7 @@ Public Class J14J15ReportTests
             Assert.Equal("欄位數超過20個以上!", Assert.Single(Search("數值報表", "Max", "1分", True)))
             Assert.Empty(Rows)
         Finally
+            ProgramFixture.OnUI(Sub() DataLog.My.MyProject.Forms.frmHisReport.Close())
             SetLogged(Ids, False)
             For Each T In Tags
                 ProgramFixture.DeleteTag(T)
