@@ -1,6 +1,6 @@
 ' Stand-in for the Jet 4.0 OLE DB provider (System.Data.OleDb) and ADOX.Catalog, which Mono lacks.
 ' DataLog's .mdb files are SQLite files here and the work goes to Mono.Data.Sqlite. Only the members
-' DataLog calls are present. Jet SQL that SQLite rejects is rewritten (Counter key, PRIMARY KEY
+' DataLog calls are present. Jet SQL becomes SQLite's where they differ (Counter key, PRIMARY KEY
 ' CLUSTERED, numeric(p,s), SELECT TOP n, mod, a bare index column, @name placeholders), and Jet's
 ' format, dateadd and minute work on the 'yyyy/MM/dd HH:mm' text the program stores for dates.
 ' One connection may serve several threads (HisConn): its commands take turns on it.

@@ -17,10 +17,10 @@ Public Class J01StartTests
     ''' <summary>
     ''' Runs the real exe twice from a copy of the program folder, through the runtime named DataLog
     ''' that stubs/run puts on PATH: the first copy starts and logs its start, the second ends at
-    ''' once and logs nothing.
+    ''' once and logs nothing, and the first ends when its 結束 is clicked.
     ''' </summary>
     <Fact>
-    Public Sub SecondCopyEndsAtOnce()
+    Public Sub SecondCopyEndsAtOnceAndTheFirstEndsBy結束()
         Dim Dir As String = Path.Combine(Path.GetTempPath, "DataLogCopy" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(Dir)
         For Each F In Directory.GetFiles(Application.StartupPath).Where(Function(n) n.EndsWith(".exe") OrElse n.EndsWith(".dll") OrElse n.EndsWith(".sql") OrElse n.EndsWith(".mdb"))
@@ -34,6 +34,10 @@ Public Class J01StartTests
             Assert.True(Second.WaitForExit(20000))
             Assert.False(First.HasExited)
             Assert.Equal(1, StartEvents(His))
+            ' 結束 on the first copy's menu bar, clicked where it stands on the main window here.
+            Dim Item As Rectangle = ProgramFixture.Main.結束ToolStripMenuItem1.Bounds
+            Process.Start("xdotool", String.Format("search --sync --onlyvisible --pid {0} --name ""DataLog V"" mousemove --window %1 {1} {2} click 1", First.Id, Item.X + Item.Width \ 2, Item.Y + Item.Height \ 2)).WaitForExit()
+            Assert.True(First.WaitForExit(20000))
         Finally
             If Not First.HasExited Then First.Kill()
             First.WaitForExit()

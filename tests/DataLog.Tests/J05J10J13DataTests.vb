@@ -6,7 +6,7 @@ Public Class J05J10J13DataTests
     Public Sub ClockRecordsLoggedTagValueInTheYearTable()
         Dim Tag = ProgramFixture.AddTag("J05測點", "AI", "9000")
         Try
-            SetLogged(Tag.ID, True)
+            ProgramFixture.SetLogged({Tag.ID}, True)
             ' The clock thread calls RecDataTable through NowTimeChange; minute 0 is in every cycle.
             ProgramFixture.OnUI(Sub()
                                     Tag.TagValue = "12.5"
@@ -15,7 +15,7 @@ Public Class J05J10J13DataTests
             Dim Rows = DataLog.modDataBase.Get_DataTableHis("select Tag" & Tag.ID & "_RV from 測點資料表" & Y & " where RecDate='" & Y & "/01/01 00:00'", Y)
             Assert.Equal(12.5, CDbl(Assert.Single(Rows.Rows)(0)))
         Finally
-            SetLogged(Tag.ID, False)
+            ProgramFixture.SetLogged({Tag.ID}, False)
             ProgramFixture.DeleteTag(Tag)
         End Try
     End Sub
@@ -46,7 +46,7 @@ Public Class J05J10J13DataTests
             Assert.Contains(Tag.ID, Split(ProgramFixture.SysRows("select TagStr from DataTable where ID=1").Rows(0)(0), ","))
         Finally
             DataLog.modDataBase.CommExcuteSys("update DataTable set RecCycle=1 where ID=1")
-            SetLogged(Tag.ID, False)
+            ProgramFixture.SetLogged({Tag.ID}, False)
             ProgramFixture.DeleteTag(Tag)
         End Try
     End Sub
@@ -85,7 +85,7 @@ Public Class J05J10J13DataTests
     Public Sub HistoryBucketsFloorMinutesAndKeepFractions()
         Dim Tag = ProgramFixture.AddTag("J05區間", "AI", "9002")
         Try
-            SetLogged(Tag.ID, True)
+            ProgramFixture.SetLogged({Tag.ID}, True)
             ProgramFixture.OnUI(Sub()
                                     For Each R In {Tuple.Create(0, "12"), Tuple.Create(3, "13"), Tuple.Create(5, "12.5"), Tuple.Create(9, "1")}
                                         Tag.TagValue = R.Item2
@@ -96,20 +96,8 @@ Public Class J05J10J13DataTests
             Dim DT = DataLog.modDataBase.GetHisValue(New Date(Y, 1, 2, 0, 0, 0), New Date(Y, 1, 2, 0, 8, 0), Groups, "Max", "5分", "測點資料表")
             Assert.Equal({Y & "/01/02 00:00|13", Y & "/01/02 00:05|12.5"}, DT.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("時間")) & "|" & CDbl(r("Value1"))))
         Finally
-            SetLogged(Tag.ID, False)
+            ProgramFixture.SetLogged({Tag.ID}, False)
             ProgramFixture.DeleteTag(Tag)
         End Try
-    End Sub
-
-    ''' <summary>Checks or unchecks a tag in 測點記錄設定, saves, and adds a missing column.</summary>
-    Private Shared Sub SetLogged(ByVal ID As String, ByVal Logged As Boolean)
-        ProgramFixture.OnUIMsg(Sub()
-                                   ProgramFixture.Main.測點記錄設定ToolStripMenuItem.PerformClick()
-                                   Dim F = DataLog.My.MyProject.Forms.frmDataTableEdit
-                                   F.dgvTagList.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = ID).Cells(1).Value = Logged
-                                   F.btnTagSet.PerformClick()
-                                   F.btnRebuildField.PerformClick()
-                                   F.Close()
-                               End Sub)
     End Sub
 End Class

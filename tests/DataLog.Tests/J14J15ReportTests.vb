@@ -66,7 +66,7 @@ Public Class J14J15ReportTests
             ProgramFixture.OnUI(Sub()
                                     If Not DataLog.modDataBase.ChkTable(Table) Then DataLog.ModDataTable.CreateDataTable(DataLog.ModDataTable.DataTableList(0).Tags, Table)
                                 End Sub)
-            SetLogged(Ids, True)
+            ProgramFixture.SetLogged(Ids, True)
             ' Rows two hours away from now, clear of the program's own minute records and of earlier runs.
             Dim T0 As Date = Today.AddHours(If(Now.Hour >= 3, Now.Hour - 2, Now.Hour + 2))
             Using Conn As New SqliteConnection("Data Source=" & IO.Path.Combine(Application.StartupPath, "His", Now.Year & ".mdb"))
@@ -129,24 +129,10 @@ Public Class J14J15ReportTests
             Assert.Empty(Rows)
         Finally
             ProgramFixture.OnUI(Sub() DataLog.My.MyProject.Forms.frmHisReport.Close())
-            SetLogged(Ids, False)
+            ProgramFixture.SetLogged(Ids, False)
             For Each T In Tags
                 ProgramFixture.DeleteTag(T)
             Next
         End Try
-    End Sub
-
-    ''' <summary>Checks or unchecks the tags in 測點記錄設定, saves, and adds missing columns.</summary>
-    Private Shared Sub SetLogged(ByVal Ids As List(Of String), ByVal Logged As Boolean)
-        ProgramFixture.OnUIMsg(Sub()
-                                   ProgramFixture.Main.測點記錄設定ToolStripMenuItem.PerformClick()
-                                   Dim F = DataLog.My.MyProject.Forms.frmDataTableEdit
-                                   For Each R As DataGridViewRow In F.dgvTagList.Rows
-                                       If Ids.Contains(CStr(R.Cells(0).Value)) Then R.Cells(1).Value = Logged
-                                   Next
-                                   F.btnTagSet.PerformClick()
-                                   F.btnRebuildField.PerformClick()
-                                   F.Close()
-                               End Sub)
     End Sub
 End Class

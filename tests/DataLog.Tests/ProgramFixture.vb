@@ -140,6 +140,20 @@ Public Class ProgramFixture
                     F.Close()
                 End Sub)
     End Sub
+
+    ''' <summary>Checks or unchecks the tags in 測點記錄設定, saves, and adds missing columns.</summary>
+    Public Shared Sub SetLogged(ByVal Ids As IEnumerable(Of String), ByVal Logged As Boolean)
+        ProgramFixture.OnUIMsg(Sub()
+                                   ProgramFixture.Main.測點記錄設定ToolStripMenuItem.PerformClick()
+                                   Dim F = DataLog.My.MyProject.Forms.frmDataTableEdit
+                                   For Each R As DataGridViewRow In F.dgvTagList.Rows
+                                       If Ids.Contains(CStr(R.Cells(0).Value)) Then R.Cells(1).Value = Logged
+                                   Next
+                                   F.btnTagSet.PerformClick()
+                                   F.btnRebuildField.PerformClick()
+                                   F.Close()
+                               End Sub)
+    End Sub
 End Class
 
 <CollectionDefinition("Program")>
