@@ -16,8 +16,8 @@ Public Class J01StartTests
 
     ''' <summary>
     ''' Runs the real exe twice from a copy of the program folder, through the runtime named DataLog
-    ''' that stubs/run puts on PATH: the first copy starts and logs its start, the second ends at
-    ''' once and logs nothing, and the first ends when its 結束 is clicked.
+    ''' that stubs/run puts on PATH and on a screen of their own: the first copy starts and logs its
+    ''' start, the second ends at once and logs nothing, and the first ends when its 結束 is clicked.
     ''' </summary>
     <Fact>
     Public Sub SecondCopyEndsAtOnceAndTheFirstEndsBy結束()
@@ -26,27 +26,34 @@ Public Class J01StartTests
         For Each F In Directory.GetFiles(Application.StartupPath).Where(Function(n) n.EndsWith(".exe") OrElse n.EndsWith(".dll") OrElse n.EndsWith(".sql") OrElse n.EndsWith(".mdb"))
             File.Copy(F, Path.Combine(Dir, Path.GetFileName(F)), True)
         Next
-        Dim First = StartCopy(Dir)
+        Dim Screen = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1280x800x24") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Display As String = ":" & Screen.StandardOutput.ReadLine()
+        Dim First = StartCopy(Dir, Display)
         Try
             Dim His As String = Path.Combine(Dir, "His", Now.Year & ".mdb")
             Assert.True(ProgramFixture.WaitFor(Function() StartEvents(His) = 1, 60))
-            Dim Second = StartCopy(Dir)
+            Dim Second = StartCopy(Dir, Display)
             Assert.True(Second.WaitForExit(20000))
             Assert.False(First.HasExited)
             Assert.Equal(1, StartEvents(His))
             ' 結束 on the first copy's menu bar, clicked where it stands on the main window here.
             Dim Item As Rectangle = ProgramFixture.Main.結束ToolStripMenuItem1.Bounds
-            Process.Start("xdotool", String.Format("search --sync --onlyvisible --pid {0} --name ""DataLog V"" mousemove --window %1 {1} {2} click 1", First.Id, Item.X + Item.Width \ 2, Item.Y + Item.Height \ 2)).WaitForExit()
+            Dim Click As New ProcessStartInfo("xdotool", String.Format("search --sync --onlyvisible --name ""DataLog V"" sleep 2 mousemove --window %1 {0} {1} click 1", Item.X + Item.Width \ 2, Item.Y + Item.Height \ 2)) With {.UseShellExecute = False}
+            Click.EnvironmentVariables("DISPLAY") = Display
+            Process.Start(Click).WaitForExit()
             Assert.True(First.WaitForExit(20000))
         Finally
             If Not First.HasExited Then First.Kill()
             First.WaitForExit()
+            Screen.Kill()
             Directory.Delete(Dir, True)
         End Try
     End Sub
 
-    Private Shared Function StartCopy(ByVal Dir As String) As Process
-        Return Process.Start(New ProcessStartInfo("DataLog", "DataLog.exe") With {.WorkingDirectory = Dir, .UseShellExecute = False})
+    Private Shared Function StartCopy(ByVal Dir As String, ByVal Display As String) As Process
+        Dim Copy As New ProcessStartInfo("DataLog", "DataLog.exe") With {.WorkingDirectory = Dir, .UseShellExecute = False}
+        Copy.EnvironmentVariables("DISPLAY") = Display
+        Return Process.Start(Copy)
     End Function
 
     Private Shared Function StartEvents(ByVal His As String) As Integer
