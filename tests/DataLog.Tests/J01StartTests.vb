@@ -36,12 +36,16 @@ Public Class J01StartTests
             Assert.True(Second.WaitForExit(20000))
             Assert.False(First.HasExited)
             Assert.Equal(1, StartEvents(His))
-            ' 結束 on the first copy's menu bar, clicked where it stands on the main window here.
+            ' 結束 on the first copy's menu bar, clicked where it stands on the main window here; a
+            ' menu bar in a window that is not yet active may take the first click to activate it.
             Dim Item As Rectangle = ProgramFixture.Main.結束ToolStripMenuItem1.Bounds
-            Dim Click As New ProcessStartInfo("xdotool", String.Format("search --sync --onlyvisible --name ""DataLog V"" sleep 2 mousemove --window %1 {0} {1} click 1", Item.X + Item.Width \ 2, Item.Y + Item.Height \ 2)) With {.UseShellExecute = False}
+            Dim Click As New ProcessStartInfo("xdotool", String.Format("search --sync --onlyvisible --name ""DataLog V"" windowfocus %1 mousemove --window %1 {0} {1} click 1", Item.X + Item.Width \ 2, Item.Y + Item.Height \ 2)) With {.UseShellExecute = False}
             Click.EnvironmentVariables("DISPLAY") = Display
-            Process.Start(Click).WaitForExit()
-            Assert.True(First.WaitForExit(20000))
+            For Attempt As Integer = 1 To 3
+                Process.Start(Click).WaitForExit()
+                If First.WaitForExit(5000) Then Exit For
+            Next
+            Assert.True(First.HasExited)
         Finally
             If Not First.HasExited Then First.Kill()
             First.WaitForExit()
