@@ -95,23 +95,26 @@ Public Class clsComClient
     End Sub
 
     Public Sub ServiceStart() Implements IDriver.ServiceStart
-        If ReadThread IsNot Nothing AndAlso ReadThread.IsAlive Then Exit Sub
+        NowMode = "R"
+        If ReadThread IsNot Nothing Then Exit Sub
         ReadThread = New Threading.Thread(AddressOf ReadValue)
         ReadThread.IsBackground = True
         ReadThread.Start()
     End Sub
 
+    ''' <summary>
+    ''' 模式 "W" 時 ReadValue 不再送命令;等進行中的輪詢結束後關閉通訊埠。ServiceStart 讓同一執行緒繼續輪詢。
+    ''' </summary>
     Public Sub ServiceStop() Implements IDriver.ServiceStop
+        NowMode = "W"
+        While NowState = "Sending"
+            DelayTime(1)
+        End While
         Try
-            If ReadThread IsNot Nothing Then
-                ReadThread.Abort()
-                ReadThread.Join(1000)
-            End If
             If Me.IsOpen = True Then Me.Close()
         Catch ex As Exception
 
         End Try
-        NowState = "Ready"
     End Sub
 
     ''' <summary>

@@ -24,7 +24,13 @@ Public Class frmDriverSet
     End Sub
     Private Sub cbDriverList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDriverList.SelectedIndexChanged
         Try
-
+            SelDriver = DriverList.Item(cbDriverList.Text)
+            Select Case SelDriver.DriverType
+                Case "ComRTU"
+                    tmpUC = New UCComPortSet With {.Dock = DockStyle.Fill, .SelDriver = SelDriver}
+            End Select
+            GroupBox1.Controls.Clear()
+            GroupBox1.Controls.Add(tmpUC)
         Catch ex As Exception
 
         End Try

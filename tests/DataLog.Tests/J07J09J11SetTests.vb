@@ -29,6 +29,33 @@ Public Class J07J09J11SetTests
         End Try
     End Sub
 
+    ''' <summary>Opens 連線設定 from the menu, picks the driver and saves.</summary>
+    Private Function PickDriver(ByVal Name As String) As List(Of String)
+        Return ProgramFixture.OnUIMsg(Sub()
+                                          ProgramFixture.Main.連線設定ToolStripMenuItem.PerformClick()
+                                          Dim F = DataLog.My.MyProject.Forms.frmDriverSet
+                                          F.cbDriverList.Text = Name
+                                          Assert.Same(DataLog.modDriver.DriverList(Name), CType(F.GroupBox1.Controls(0), DataLog.UCComPortSet).SelDriver)
+                                          F.btnSet.PerformClick()
+                                      End Sub)
+    End Function
+
+    <Fact>
+    Public Sub J07PickingAnotherDriverSavesItAndSwitchesPolling()
+        Dim Before As DataLog.clsComRTU = DataLog.modSys.MyDriver
+        Try
+            Assert.Equal({"設定完成"}, PickDriver("ComRTU2"))
+            Assert.Equal("ComRTU2", ProgramFixture.SysRows("select DriverName from SysSet").Rows(0)(0))
+            Assert.Same(DataLog.modDriver.DriverList("ComRTU2"), DataLog.modSys.MyDriver)
+            Assert.False(Before.IsOpen)
+            Assert.Equal("連線方式:ComRTU2(COM1:9600,0,8,0)", ProgramFixture.Main.tsslblDriver.Text)
+        Finally
+            Assert.Equal({"設定完成"}, PickDriver("ComRTU"))
+        End Try
+        Assert.Same(Before, DataLog.modSys.MyDriver)
+        Assert.True(ProgramFixture.WaitFor(Function() Before.IsOpen, 10))
+    End Sub
+
     ''' <summary>Opens 簡訊設定 from the menu, checks the shown port and saves Port.</summary>
     Private Function SetSMSPort(ByVal Port As String, ByVal Shown As String) As List(Of String)
         Return ProgramFixture.OnUIMsg(Sub()
