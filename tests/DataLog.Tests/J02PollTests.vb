@@ -4,30 +4,6 @@ Imports System.IO
 Public Class J02PollTests
     Shared ReadOnly RegFile As String = Path.Combine(Application.StartupPath, "registers.txt")
 
-    ''' <summary>Opens 通訊命令編輯 from the menu, runs the action on the form and returns the MsgBox texts.</summary>
-    Friend Shared Function CmdEdit(ByVal Action As Action(Of DataLog.frmCmdEdit_ModbusRTU)) As List(Of String)
-        Return ProgramFixture.OnUIMsg(Sub()
-                                          ProgramFixture.Main.ToolStripMenuItem4.PerformClick()
-                                          Dim F = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
-                                          Action(F)
-                                          F.Close()
-                                      End Sub)
-    End Function
-
-    Friend Shared Sub Fill(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Desc As String, ByVal Fn As Integer, ByVal Address As Integer, ByVal Length As Integer)
-        F.txtDescName.Text = Desc
-        F.txtSlaveID.Text = "1"
-        F.cbFunction.SelectedIndex = Fn - 1
-        F.txtAddress.Text = Address
-        F.txtLength.Text = Length
-    End Sub
-
-    ''' <summary>Picks the command in the list as a click does, so the fields show it.</summary>
-    Friend Shared Sub Pick(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Index As String)
-        F.ListBox1.SelectedIndex = F.ListBox1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CStr(r("index")) = Index)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Status() As String
         Dim S As String = Nothing
         ProgramFixture.OnUI(Sub() S = ProgramFixture.Main.tssConnState.Text & "/" & ProgramFixture.Main.tssConnState.BackColor.Name)
@@ -56,8 +32,8 @@ Public Class J02PollTests
             Assert.True(ProgramFixture.WaitFor(Function() ProgramFixture.Main.TXRXState.Text = "Rx", 5))
             File.WriteAllLines(RegFile, {"7=4321", "8=0"})
             Assert.True(ProgramFixture.WaitFor(Function() AI.TagValue = "4321" AndAlso DI.TagValue = "0" AndAlso Cell(AI) = "4321", 10))
-            Assert.Equal({"新增完成!"}, CmdEdit(Sub(F)
-                                                 Fill(F, "J02過長", 3, 0, 200)
+            Assert.Equal({"新增完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                 ProgramFixture.Fill(F, "J02過長", 3, 0, 200)
                                                  F.btnNew.PerformClick()
                                                  Idx = F.lblCmdID.Text
                                              End Sub))
@@ -65,8 +41,8 @@ Public Class J02PollTests
         Finally
             If AI IsNot Nothing Then ProgramFixture.DeleteTag(AI)
             If DI IsNot Nothing Then ProgramFixture.DeleteTag(DI)
-            If Idx IsNot Nothing Then CmdEdit(Sub(F)
-                                                  Pick(F, Idx)
+            If Idx IsNot Nothing Then ProgramFixture.CmdEdit(Sub(F)
+                                                  ProgramFixture.Pick(F, Idx)
                                                   F.btnDel.PerformClick()
                                               End Sub)
             File.Delete(RegFile)

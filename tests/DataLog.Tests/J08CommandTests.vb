@@ -15,13 +15,13 @@ Public Class J08CommandTests
         Try
             ' The trial takes 2 commands in all; the third gets the trial message.
             Do While Rows.Rows.Count < 2
-                Assert.Equal({"新增完成!"}, J02PollTests.CmdEdit(Sub(F)
-                                                                  J02PollTests.Fill(F, "J08命令", 4, 10, 3)
+                Assert.Equal({"新增完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                                  ProgramFixture.Fill(F, "J08命令", 4, 10, 3)
                                                                   F.btnNew.PerformClick()
                                                                   Added.Add(F.lblCmdID.Text)
                                                               End Sub))
             Loop
-            Assert.Equal({"Demo版只能增加2筆命令~購買正式版才能無限增加"}, J02PollTests.CmdEdit(Sub(F) F.btnNew.PerformClick()))
+            Assert.Equal({"Demo版只能增加2筆命令~購買正式版才能無限增加"}, ProgramFixture.CmdEdit(Sub(F) F.btnNew.PerformClick()))
             Assert.Equal(2, Rows.Rows.Count)
             Dim Idx As String = Added(0)
             Assert.Equal("01,04,00,0A,00,03", CommandStr(Idx))
@@ -29,8 +29,8 @@ Public Class J08CommandTests
             Assert.Equal(New Byte() {1, 4, 0, 10, 0, 3}, Sent.Take(6).ToArray)
             Assert.True(DataLog.modMosbus.ChkCRC16(Sent))
 
-            Assert.Equal({"儲存完成!"}, J02PollTests.CmdEdit(Sub(F)
-                                                              J02PollTests.Pick(F, Idx)
+            Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                              ProgramFixture.Pick(F, Idx)
                                                               Assert.Equal({"J08命令", "10", "3"}, {F.txtDescName.Text, F.txtAddress.Text, F.txtLength.Text})
                                                               F.txtAddress.Text = "300"
                                                               F.txtLength.Text = "5"
@@ -41,15 +41,15 @@ Public Class J08CommandTests
             Assert.Equal(5 * 2 + 5, Driver.ReceivedCollection(Idx).Length)
             ' Saving the first of two commands keeps its reply buffer first, where ReadValue looks.
             Dim First As String = CStr(Rows.Rows(0)("Index"))
-            Assert.Equal({"儲存完成!"}, J02PollTests.CmdEdit(Sub(F)
-                                                              J02PollTests.Pick(F, First)
+            Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                              ProgramFixture.Pick(F, First)
                                                               F.btnSave.PerformClick()
                                                           End Sub))
             Assert.Same(Driver.ReceivedCollection(First), Driver.ReceivedCollection(1))
         Finally
             For Each Idx In Added
-                Assert.Equal({"刪除完成!"}, J02PollTests.CmdEdit(Sub(F)
-                                                                  J02PollTests.Pick(F, Idx)
+                Assert.Equal({"刪除完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                                  ProgramFixture.Pick(F, Idx)
                                                                   F.btnDel.PerformClick()
                                                               End Sub))
             Next

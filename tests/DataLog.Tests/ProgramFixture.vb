@@ -31,28 +31,38 @@ Public Class ProgramFixture
             Throw New TimeoutException("frmMain did not show")
         End If
         Main = Application.OpenForms.OfType(Of DataLog.frmMain).First
-        If SysRows("select * from CommandList").Rows.Count = 0 Then AddCommand("J00讀取", 3, 0, 10)
+        ' The tags the tests add go under one command, function 03 on registers 0 to 9.
+        If SysRows("select * from CommandList").Rows.Count = 0 Then
+            CmdEdit(Sub(F)
+                        Fill(F, "J00讀取", 3, 0, 10)
+                        F.btnNew.PerformClick()
+                    End Sub)
+        End If
     End Sub
 
-    ''' <summary>
-    ''' Adds a Modbus command through 通訊命令編輯 (frmCmdEdit_ModbusRTU's 新增), as a user does. The
-    ''' fixture keeps one, function 03 on registers 0 to 9, for the tags the tests add.
-    ''' </summary>
-    Public Shared Function AddCommand(ByVal Desc As String, ByVal FunctionCode As Integer, ByVal Address As Integer, ByVal Length As Integer) As List(Of String)
+    ''' <summary>Opens 通訊命令編輯 from the menu, runs the action on the form and returns the MsgBox texts.</summary>
+    Public Shared Function CmdEdit(ByVal Action As Action(Of DataLog.frmCmdEdit_ModbusRTU)) As List(Of String)
         Return OnUIMsg(Sub()
-                           Dim F As DataLog.frmCmdEdit_ModbusRTU = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
-                           F.Dispose()
-                           F = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
-                           F.Show()
-                           F.txtDescName.Text = Desc
-                           F.txtSlaveID.Text = "1"
-                           F.cbFunction.SelectedIndex = FunctionCode - 1
-                           F.txtAddress.Text = Address
-                           F.txtLength.Text = Length
-                           F.btnNew.PerformClick()
+                           Main.ToolStripMenuItem4.PerformClick()
+                           Dim F = DataLog.My.MyProject.Forms.frmCmdEdit_ModbusRTU
+                           Action(F)
                            F.Close()
                        End Sub)
     End Function
+
+    Public Shared Sub Fill(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Desc As String, ByVal Fn As Integer, ByVal Address As Integer, ByVal Length As Integer)
+        F.txtDescName.Text = Desc
+        F.txtSlaveID.Text = "1"
+        F.cbFunction.SelectedIndex = Fn - 1
+        F.txtAddress.Text = Address
+        F.txtLength.Text = Length
+    End Sub
+
+    ''' <summary>Picks the command in the list as a click does, so the fields show it.</summary>
+    Public Shared Sub Pick(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Index As String)
+        F.ListBox1.SelectedIndex = F.ListBox1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CStr(r("index")) = Index)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Runs the action on the program's UI thread, where its default form instances live.</summary>
     Public Shared Sub OnUI(ByVal Action As Action)
