@@ -3,7 +3,8 @@
 ' what frmReport1 and frmHisReport call. It reads the loaded report definition's DataSets (with
 ' their Fields) and ReportParameters, refuses a parameter or a data source the definition does not
 ' declare, and shows the parameters' values in a line and the data source's rows in a grid under
-' the DataSet's fields, instead of laying out the report.
+' the fields that the definition's body binds (each Fields!X.Value in its Tablix cells or chart, in
+' the body's order; none when it binds none), instead of laying out the report or drawing a chart.
 Imports System.IO
 
 Namespace Global.Microsoft.Reporting.WinForms
@@ -39,6 +40,8 @@ Namespace Global.Microsoft.Reporting.WinForms
         ' DataSet name -> its fields (Field Name, DataField), from the loaded definition.
         Friend DataSets As New Dictionary(Of String, List(Of KeyValuePair(Of String, String)))
         Friend Declared As New List(Of String)
+        ' Field names that the body's expressions name, in order.
+        Friend Bound As New List(Of String)
         Friend Parameters As New List(Of ReportParameter)
 
         Public Sub LoadReportDefinition(ByVal Definition As TextReader)
@@ -46,6 +49,7 @@ Namespace Global.Microsoft.Reporting.WinForms
             DataSets.Clear()
             Declared.Clear()
             Parameters.Clear()
+            Bound = Text.RegularExpressions.Regex.Matches(Doc.Descendants().First(Function(x) x.Name.LocalName = "Body").ToString, "Fields!(\w+)\.Value").Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value).Distinct.ToList
             For Each DS In Doc.Descendants().Where(Function(x) x.Name.LocalName = "DataSet")
                 DataSets(DS.Attribute("Name").Value) = DS.Descendants().Where(Function(x) x.Name.LocalName = "Field").Select(Function(f) New KeyValuePair(Of String, String)(f.Attribute("Name").Value, f.Elements().First(Function(x) x.Name.LocalName = "DataField").Value)).ToList
             Next
@@ -91,8 +95,9 @@ Namespace Global.Microsoft.Reporting.WinForms
                 End If
                 Dim DT As DataTable = TryCast(Source.Value, DataTable)
                 If DT Is Nothing Then Continue For
-                ' Fields the rows don't carry stay out of the grid.
-                Dim Fields = LocalReport.DataSets(Source.Name).Where(Function(f) DT.Columns.Contains(f.Value)).ToList
+                ' Fields the body does not bind or the rows don't carry stay out of the grid.
+                Dim Fields = LocalReport.DataSets(Source.Name).Where(Function(f) LocalReport.Bound.Contains(f.Key) AndAlso DT.Columns.Contains(f.Value)).OrderBy(Function(f) LocalReport.Bound.IndexOf(f.Key)).ToList
+                If Fields.Count = 0 Then Continue For
                 For Each F In Fields
                     Grid.Columns.Add(F.Key, F.Key)
                 Next

@@ -9,6 +9,11 @@ Public Class J14J15ReportTests
         Return Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)))).ToList
     End Function
 
+    ''' <summary>The headers of the report viewer grid's columns.</summary>
+    Private Shared Function Columns(ByVal Viewer As Control) As List(Of String)
+        Return Viewer.Controls.OfType(Of DataGridView).Single.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText).ToList
+    End Function
+
     Private Shared Function ParamLine(ByVal Viewer As Control) As String
         Return Viewer.Controls.OfType(Of Label).Single.Text
     End Function
@@ -25,7 +30,7 @@ Public Class J14J15ReportTests
                                 DataLog.modDataBase.Record_Alarm(1, Now, "J14新警報", "98", Nothing, Nothing)
                                 ProgramFixture.Main.事件警報記錄報表ToolStripMenuItem.PerformClick()
                             End Sub)
-        Dim Rows As List(Of String) = Nothing, Line As String = ""
+        Dim Rows As List(Of String) = Nothing, Line As String = "", Cols As List(Of String) = Nothing
         Dim Search = Function(Events As Boolean, SDate As Date, Filter As String) ProgramFixture.OnUIMsg(
             Sub()
                 Dim F = DataLog.My.MyProject.Forms.frmReport1
@@ -35,10 +40,12 @@ Public Class J14J15ReportTests
                 F.txtParam.Text = Filter
                 F.btnSearch.PerformClick()
                 Rows = Shown(F.rpView)
+                Cols = Columns(F.rpView)
                 Line = ParamLine(F.rpView)
             End Sub)
 
         Assert.Empty(Search(True, Today, ""))
+        Assert.Equal(Of String)({"RecDate", "Msg", "State", "LoginName", "Remark"}, Cols)
         Assert.Contains(Rows, Function(r) r.Contains("|J14事件|J14狀態|"))
         Assert.Contains(Rows, Function(r) r.Contains("|系統狀態|啟動|"))
         Search(True, Today, "J14%")
@@ -47,6 +54,7 @@ Public Class J14J15ReportTests
         Search(False, New Date(Y - 1, 12, 31), "J14%")
         Assert.Contains("J14舊警報", Rows.First)
         Assert.Contains("J14新警報", Rows.Last)
+        Assert.Equal(Of String)({"RecDate", "ReTime", "Description", "AlarmValue", "AckUser", "AckTime", "Remark"}, Cols)
         Assert.Equal("SelDate: " & (Y - 1) & "/12/31~" & Format(Today, "yyyy/MM/dd"), Line)
         Assert.Equal("選擇日期範圍無資料!", Assert.Single(Search(False, Today, "J14無此警報")))
         Assert.Empty(Rows)
@@ -86,7 +94,7 @@ Public Class J14J15ReportTests
                 Next
             End Using
 
-            Dim Rows As List(Of String) = Nothing, Line As String = ""
+            Dim Rows As List(Of String) = Nothing, Line As String = "", Cols As List(Of String) = Nothing
             Dim Search = Function(RptType As String, Op As String, Range As String, All As Boolean) ProgramFixture.OnUIMsg(
                 Sub()
                     Dim F = DataLog.My.MyProject.Forms.frmHisReport
@@ -102,6 +110,7 @@ Public Class J14J15ReportTests
                     F.DTPEDate.Value = T0.AddMinutes(9)
                     F.btnSearch.PerformClick()
                     Rows = Shown(F.rpview)
+                    Cols = Columns(F.rpview)
                     Line = ParamLine(F.rpview)
                 End Sub)
             Dim Bucket = Function(Fmt As String, Minutes As Integer, A As Integer) Format(T0.AddMinutes(Minutes), Fmt) & "|" & A & "|" & A * 10
@@ -116,12 +125,14 @@ Public Class J14J15ReportTests
             Assert.Equal("測點資料表", Tree(0))
             Assert.Contains(Ids(0) & ":J15測點1", Tree)
             Assert.Empty(Search("數值報表", "Avg", "5分", False))
+            Assert.Equal(Of String)({"時間", "Value1", "Value2"}, Cols)
             Assert.Equal(Of String)({Bucket("yyyy/MM/dd HH:mm", 0, 4), Bucket("yyyy/MM/dd HH:mm", 5, 10)}, Rows)
             Assert.Contains("FieldName: J15測點1, J15測點2", Line)
             Assert.Contains("HH: 51, 52   ", Line)
             Assert.EndsWith("LL: 1, 2", Line)
             Search("趨勢圖報表", "Max", "10分", False)
             Assert.Equal(Of String)({Bucket("yyyy/MM/dd HH:mm", 0, 10)}, Rows)
+            Assert.Equal(Of String)({"時間", "Value1", "Value2"}, Cols)
             Assert.DoesNotContain("HH:", Line)
             Search("數值報表", "Min", "60分", False)
             Assert.Equal(Of String)({Bucket("yyyy/MM/dd HH:00", 0, 2)}, Rows)
