@@ -5,6 +5,7 @@ INSERT INTO SysSet VALUES (1, 'ComRTU', 'GSM', '', '');
 
 CREATE TABLE DriverList (ID INTEGER PRIMARY KEY, DriverType TEXT, Name TEXT, Port TEXT, Connstr TEXT, [Desc] TEXT, TimeOut INTEGER, PollTime INTEGER);
 INSERT INTO DriverList VALUES (1, 'ComRTU', 'ComRTU', 'COM1', '9600,0,8,0', 'Modbus RTU', 1000, 300);
+INSERT INTO DriverList VALUES (2, 'ComRTU', 'ComRTU2', 'COM1', '9600,0,8,0', 'Modbus RTU', 1000, 300);
 
 CREATE TABLE SMSList (ID INTEGER PRIMARY KEY, SMSType TEXT, Name TEXT, Port TEXT, Connstr TEXT, DescName TEXT);
 INSERT INTO SMSList VALUES (1, 'GSM', 'GSM簡訊機', 'COM2', '', 'GSM');

@@ -1,1 +1,1 @@
-CREATE TABLE TableName ([Index] INTEGER PRIMARY KEY, RecDate TEXT, Msg TEXT, State TEXT, LoginName TEXT, Remark TEXT)
+CREATE TABLE TableName ([Index] Counter PRIMARY KEY, RecDate TEXT, Msg TEXT, State TEXT, LoginName TEXT, Remark TEXT)

@@ -25,9 +25,7 @@ Partial Class UCSMSSet
         Me.lblPort = New System.Windows.Forms.Label
         Me.cbPort = New System.Windows.Forms.ComboBox
         Me.txtPort = New System.Windows.Forms.TextBox
-        Me.lblConnstr = New System.Windows.Forms.Label
         Me.txtConnstr = New System.Windows.Forms.TextBox
-        Me.lblDep = New System.Windows.Forms.Label
         Me.txtDep = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
@@ -56,16 +54,7 @@ Partial Class UCSMSSet
         Me.txtPort.Name = "txtPort"
         Me.txtPort.Size = New System.Drawing.Size(120, 22)
         Me.txtPort.TabIndex = 2
-        '
-        'lblConnstr
-        '
-        Me.lblConnstr.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.lblConnstr.Location = New System.Drawing.Point(3, 28)
-        Me.lblConnstr.Name = "lblConnstr"
-        Me.lblConnstr.Size = New System.Drawing.Size(90, 18)
-        Me.lblConnstr.TabIndex = 3
-        Me.lblConnstr.Text = "伺服器IP:"
-        Me.lblConnstr.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.txtPort.Visible = False
         '
         'txtConnstr
         '
@@ -73,16 +62,7 @@ Partial Class UCSMSSet
         Me.txtConnstr.Name = "txtConnstr"
         Me.txtConnstr.Size = New System.Drawing.Size(120, 22)
         Me.txtConnstr.TabIndex = 4
-        '
-        'lblDep
-        '
-        Me.lblDep.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.lblDep.Location = New System.Drawing.Point(3, 52)
-        Me.lblDep.Name = "lblDep"
-        Me.lblDep.Size = New System.Drawing.Size(90, 18)
-        Me.lblDep.TabIndex = 5
-        Me.lblDep.Text = "部門:"
-        Me.lblDep.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.txtConnstr.Visible = False
         '
         'txtDep
         '
@@ -90,15 +70,14 @@ Partial Class UCSMSSet
         Me.txtDep.Name = "txtDep"
         Me.txtDep.Size = New System.Drawing.Size(120, 22)
         Me.txtDep.TabIndex = 6
+        Me.txtDep.Visible = False
         '
         'UCSMSSet
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.txtDep)
-        Me.Controls.Add(Me.lblDep)
         Me.Controls.Add(Me.txtConnstr)
-        Me.Controls.Add(Me.lblConnstr)
         Me.Controls.Add(Me.txtPort)
         Me.Controls.Add(Me.cbPort)
         Me.Controls.Add(Me.lblPort)
@@ -111,9 +90,7 @@ Partial Class UCSMSSet
     Friend WithEvents lblPort As System.Windows.Forms.Label
     Friend WithEvents cbPort As System.Windows.Forms.ComboBox
     Friend WithEvents txtPort As System.Windows.Forms.TextBox
-    Friend WithEvents lblConnstr As System.Windows.Forms.Label
     Friend WithEvents txtConnstr As System.Windows.Forms.TextBox
-    Friend WithEvents lblDep As System.Windows.Forms.Label
     Friend WithEvents txtDep As System.Windows.Forms.TextBox
 
 End Class

@@ -1,8 +1,9 @@
 Imports System.IO.Ports
 
 ''' <summary>
-''' 序列埠驅動程式的共用基底(clsComRTU 繼承)。命令、回應緩衝與測點都以命令 ID 為鍵,
-''' 三個集合的順序一致,所以 ReadValue 可用位置(1 起算)輪詢。
+''' The common base of the serial-port drivers (clsComRTU inherits it). Commands, reply buffers
+''' and tags are all keyed by command ID and kept in the same order, so ReadValue can poll them by
+''' position (from 1).
 ''' </summary>
 Public Class clsComClient
     Inherits SerialPort
@@ -76,7 +77,7 @@ Public Class clsComClient
     End Sub
 
     ''' <summary>
-    ''' Connstr 為 "鮑率,同位檢查索引,資料位元,停止位元索引",例如 "9600,0,8,0"。
+    ''' Connstr is "baud rate,parity index,data bits,stop bits index", e.g. "9600,0,8,0".
     ''' </summary>
     Public Sub Connect() Implements IDriver.Connect
         Try
@@ -103,7 +104,8 @@ Public Class clsComClient
     End Sub
 
     ''' <summary>
-    ''' 模式 "W" 時 ReadValue 不再送命令;等進行中的輪詢結束後關閉通訊埠。ServiceStart 讓同一執行緒繼續輪詢。
+    ''' In mode "W" ReadValue sends no more commands; the port closes once the poll in progress
+''' ends. ServiceStart lets the same thread go on polling.
     ''' </summary>
     Public Sub ServiceStop() Implements IDriver.ServiceStop
         NowMode = "W"
@@ -118,7 +120,8 @@ Public Class clsComClient
     End Sub
 
     ''' <summary>
-    ''' 清空接收緩衝用:沒有資料時立即傳回 ""(Mono 的 SerialPort.ReadExisting 會一直等到有資料)。
+    ''' Empties the receive buffer: returns "" at once when nothing is waiting (Mono's
+''' SerialPort.ReadExisting blocks until data arrives).
     ''' </summary>
     Public Shadows Function ReadExisting() As String
         If Me.BytesToRead = 0 Then Return ""
@@ -148,7 +151,7 @@ Public Class clsComClient
     End Sub
 
     ''' <summary>
-    ''' TagName 為測點 ID(frmTagEdit 傳入 SelTag.ID)。
+    ''' TagName is the tag's ID (frmTagEdit passes SelTag.ID).
     ''' </summary>
     Public Sub Add_TagName(ByVal CommandID As String, ByVal TagName As String) Implements IDriver.Add_TagName
         Try

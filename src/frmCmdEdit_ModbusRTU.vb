@@ -12,7 +12,7 @@ Public Class frmCmdEdit_ModbusRTU
             ' address low, length high, length low.
             Dim Data() As String = Split(SelRow("Commandstr"), ",")
             txtDescName.Text = SelRow("DescName")
-            txtSlaveID.Text = CByte(Data(0))
+            txtSlaveID.Text = CByte("&h" & Data(0))
             cbDrvierName.SelectedValue = SelRow("DriverID")
             ' Function codes 01 to 04 map to combo indexes 0 to 3, so the item order must not
             ' change.

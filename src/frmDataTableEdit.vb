@@ -35,6 +35,7 @@ Public Class frmDataTableEdit
                 Exit Sub
             End If
             CommExcuteSys("update DataTable set RecCycle=" & txtRecCycle.Text & " where id=1")
+            DataTableList(0).RecCycle = txtRecCycle.Text
             MsgBox("設定完成!")
         Catch ex As Exception
 
@@ -96,6 +97,7 @@ Public Class frmDataTableEdit
                         End Try
                     End If
                 Next
+                dgvTagList.Invalidate()
 
             End If
         Catch ex As Exception

@@ -57,6 +57,7 @@ Public Class frmMain
                         End If
                     Next
             End Select
+            dgvTagList.Invalidate()
         End If
     End Sub
 
@@ -324,6 +325,7 @@ Public Class frmMain
     ''' End stops the process at once, so the Closing handler does not get a chance to cancel it.
     ''' </summary>
     Private Sub 結束ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 結束ToolStripMenuItem.Click, 結束ToolStripMenuItem1.Click
+        NotifyIcon1.Dispose()
         End
     End Sub
 

@@ -3,7 +3,7 @@ Imports System.Text
 
 ''' <summary>
 ''' Stand-in for the GSM modem that DataLog's clsComSMS (src/clsComSMS.vb) drives on its serial
-''' port. Run as `GsmModem.exe &lt;pty device&gt; &lt;log file&gt;`. It answers AT+CGMI, ATZ, AT,
+''' port. Run as `GsmModem.exe &lt;pty device&gt; &lt;log file&gt;`. It answers AT+CGMI, ATZ,
 ''' AT+CMGF=0 and AT+CMGS=&lt;n&gt; (PDU mode, with the "&gt; " prompt), reads the PDU up to
 ''' Ctrl-Z, decodes the destination number (semi-octets) and the UCS2 text, appends a line
 ''' "time, tab, number, tab, text" to the log file and replies +CMGS: &lt;reference&gt; and OK.
@@ -25,7 +25,7 @@ Module GsmModem
             If Cmd = "" Then Continue Do
             If Cmd = "AT+CGMI" Then
                 Reply(vbCrLf & "GSM MODEM STAND-IN" & vbCrLf & vbCrLf & "OK" & vbCrLf)
-            ElseIf Cmd = "AT" OrElse Cmd = "ATZ" OrElse Cmd = "AT+CMGF=0" Then
+            ElseIf Cmd = "ATZ" OrElse Cmd = "AT+CMGF=0" Then
                 Reply(vbCrLf & "OK" & vbCrLf)
             ElseIf Cmd.StartsWith("AT+CMGS=") AndAlso IsNumeric(Cmd.Substring(8)) Then
                 Reply(vbCrLf & "> ")
@@ -33,10 +33,9 @@ Module GsmModem
                 Do
                     B = Rx.ReadByte()
                     If B < 0 Then Exit Sub
-                    If B = &H1A OrElse B = &H1B Then Exit Do
+                    If B = &H1A Then Exit Do
                     If B > 32 Then Pdu.Append(ChrW(B))
                 Loop
-                If B = &H1B Then Reply(vbCrLf & "OK" & vbCrLf) : Continue Do
                 Try
                     Dim Sms As String = Decode(Pdu.ToString, CInt(Cmd.Substring(8)))
                     File.AppendAllText(Args(1), Format(Now, "yyyy/MM/dd HH:mm:ss") & vbTab & Sms & vbLf, New UTF8Encoding(False))

@@ -2,10 +2,9 @@
 ' its serial line. Usage: mono ModbusSlave.exe <serial device> <register file>
 ' The register file holds lines "address=value" (decimal, 16-bit; an absent address reads 0) and
 ' is read again for every request, so a value can be changed while the program runs.
-' Answers functions 01/02 (bit n = register n nonzero), 03/04 (registers) and 06 (writes one
-' register into the file) for any slave address; a quantity beyond the Modbus limits gets
-' exception 03, and a frame with a wrong CRC gets no answer.
-Imports System.Collections.Generic
+' Answers functions 01/02 (bit n = register n nonzero) and 03/04 (registers) for any slave
+' address; a quantity beyond the Modbus limits gets exception 03, and a frame with a wrong CRC
+' gets no answer.
 Imports System.IO
 Imports System.IO.Ports
 
@@ -60,10 +59,6 @@ Module ModbusSlave
                     Body.Add(CByte(v >> 8))
                     Body.Add(CByte(v And &HFF))
                 Next
-            Case 6
-                Regs(Addr) = Count
-                WriteRegisters(Regs)
-                Body.AddRange({Req(2), Req(3), Req(4), Req(5)})
             Case Else
                 Return Nothing
         End Select
@@ -98,14 +93,6 @@ Module ModbusSlave
         Next
         Return Regs
     End Function
-
-    Sub WriteRegisters(ByVal Regs As Dictionary(Of Integer, Integer))
-        Dim Lines As New List(Of String)
-        For Each K As Integer In Regs.Keys
-            Lines.Add(K & "=" & Regs(K))
-        Next
-        File.WriteAllLines(RegFile, Lines)
-    End Sub
 
     ' Modbus CRC16: start FFFF, reflected polynomial A001.
     Function Crc(ByVal Data() As Byte, ByVal Length As Integer) As Integer

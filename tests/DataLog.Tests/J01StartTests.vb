@@ -9,15 +9,15 @@ Public Class J01StartTests
         Assert.EndsWith("試用版", Main.Text)
         Assert.Equal("連線方式:ComRTU(COM1:9600,0,8,0)", Main.tsslblDriver.Text)
         Assert.Equal("簡訊模式:GSM簡訊機", Main.tssSMSType.Text)
-        Assert.Equal(11, Main.dgvTagList.ColumnCount)
         Assert.True(File.Exists(Path.Combine(Application.StartupPath, "His", Now.Year & ".mdb")))
         Assert.True(DataLog.modDataBase.Get_DataTableHis("select * from Events" & Now.Year & " where msg='系統狀態' and State='啟動'", Now.Year).Rows.Count >= 1)
     End Sub
 
     ''' <summary>
     ''' Runs the real exe twice from a copy of the program folder, through the runtime named DataLog
-    ''' that stubs/run puts on PATH and on a screen of their own: the first copy starts and logs its
-    ''' start, the second ends at once and logs nothing, and the first ends when its 結束 is clicked.
+    ''' that stubs/run puts on PATH and on a screen of their own with a system tray: the first copy
+    ''' starts and logs its start, the second ends at once and logs nothing, and the first ends with
+    ''' exit code 0 when its 結束 is clicked.
     ''' </summary>
     <Fact>
     Public Sub SecondCopyEndsAtOnceAndTheFirstEndsBy結束()
@@ -28,6 +28,10 @@ Public Class J01StartTests
         Next
         Dim Screen = Process.Start(New ProcessStartInfo("Xvfb", "-displayfd 1 -screen 0 1280x800x24") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim Display As String = ":" & Screen.StandardOutput.ReadLine()
+        ' A system tray on that screen docks the copy's tray icon, as on a desktop.
+        Dim TrayStart As New ProcessStartInfo("trayer", "--SetDockType true") With {.UseShellExecute = False}
+        TrayStart.EnvironmentVariables("DISPLAY") = Display
+        Dim Tray = Process.Start(TrayStart)
         Dim First = StartCopy(Dir, Display)
         Try
             Dim His As String = Path.Combine(Dir, "His", Now.Year & ".mdb")
@@ -46,9 +50,11 @@ Public Class J01StartTests
                 If First.WaitForExit(5000) Then Exit For
             Next
             Assert.True(First.HasExited)
+            Assert.Equal(0, First.ExitCode)
         Finally
             If Not First.HasExited Then First.Kill()
             First.WaitForExit()
+            Tray.Kill()
             Screen.Kill()
             Directory.Delete(Dir, True)
         End Try

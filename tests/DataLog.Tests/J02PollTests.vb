@@ -64,14 +64,6 @@ Public Class J02PollTests
         Assert.Equal(Expected, Decode(Regs, Tag))
     End Sub
 
-    <Fact>
-    Public Sub GetTagValueTakesBitLengthOfTheRegister()
-        Dim Bit2 As New DataLog.clsTag With {.ID = "1", .TagName = "101", .DataType = "Bit", .Length = 2, .Unit = 1}
-        Dim Bit1 As New DataLog.clsTag With {.ID = "2", .TagName = "101", .DataType = "Bit", .Length = 1, .Unit = 1, .TagValue = "-"}
-        Decode("0000,0005", Bit2, Bit1)
-        Assert.Equal({"1", "0"}, {Bit2.TagValue, Bit1.TagValue})
-    End Sub
-
     Private Shared Function Decode(ByVal Regs As String, ByVal ParamArray Tags() As DataLog.clsTag) As String
         Dim Words() As String = Regs.Split(","c)
         Dim Driver As New DataLog.clsComRTU

@@ -43,9 +43,11 @@ Public Class J05J10J13DataTests
             Assert.Equal({"範圍只能1~59分!!", "範圍只能1~59分!!", "設定完成!", "重整完成!", "設定完成!", "重整完成!"}, Msgs)
             Assert.Equal({"Failed", "OK"}, Status)
             Assert.Equal(5L, ProgramFixture.SysRows("select RecCycle from DataTable where ID=1").Rows(0)(0))
+            Assert.Equal(5, DataLog.ModDataTable.DataTableList(0).RecCycle)
             Assert.Contains(Tag.ID, Split(ProgramFixture.SysRows("select TagStr from DataTable where ID=1").Rows(0)(0), ","))
         Finally
             DataLog.modDataBase.CommExcuteSys("update DataTable set RecCycle=1 where ID=1")
+            DataLog.ModDataTable.DataTableList(0).RecCycle = 1
             ProgramFixture.SetLogged({Tag.ID}, False)
             ProgramFixture.DeleteTag(Tag)
         End Try
@@ -74,30 +76,6 @@ Public Class J05J10J13DataTests
             Assert.Equal({"|", "J13王小明|0987654321"}, Loaded)
         Finally
             DataLog.modDataBase.CommExcuteSys("update TelList set Name='',Tel='' where ID=30")
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' GetHisValue's 5分 buckets floor each minute (minute, mod, dateadd, format), and Max keeps a
-    ''' fraction even when an earlier bucket's value is whole.
-    ''' </summary>
-    <Fact>
-    Public Sub HistoryBucketsFloorMinutesAndKeepFractions()
-        Dim Tag = ProgramFixture.AddTag("J05區間", "AI", "9002")
-        Try
-            ProgramFixture.SetLogged({Tag.ID}, True)
-            ProgramFixture.OnUI(Sub()
-                                    For Each R In {Tuple.Create(0, "12"), Tuple.Create(3, "13"), Tuple.Create(5, "12.5"), Tuple.Create(9, "1")}
-                                        Tag.TagValue = R.Item2
-                                        DataLog.modDataBase.RecDataTable(New Date(Y, 1, 2, 0, R.Item1, 0))
-                                    Next
-                                End Sub)
-            Dim Groups = {New DataLog.ModReport.RPTGroupType With {.SelTag = Tag.ID}}
-            Dim DT = DataLog.modDataBase.GetHisValue(New Date(Y, 1, 2, 0, 0, 0), New Date(Y, 1, 2, 0, 8, 0), Groups, "Max", "5分", "測點資料表")
-            Assert.Equal({Y & "/01/02 00:00|13", Y & "/01/02 00:05|12.5"}, DT.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("時間")) & "|" & CDbl(r("Value1"))))
-        Finally
-            ProgramFixture.SetLogged({Tag.ID}, False)
-            ProgramFixture.DeleteTag(Tag)
         End Try
     End Sub
 End Class

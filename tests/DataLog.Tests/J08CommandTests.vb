@@ -32,12 +32,17 @@ Public Class J08CommandTests
             Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
                                                               ProgramFixture.Pick(F, Idx)
                                                               Assert.Equal({"J08命令", "10", "3"}, {F.txtDescName.Text, F.txtAddress.Text, F.txtLength.Text})
+                                                              F.txtSlaveID.Text = "16"
                                                               F.txtAddress.Text = "300"
                                                               F.txtLength.Text = "5"
                                                               F.btnSave.PerformClick()
                                                           End Sub))
-            Assert.Equal("01,04,01,2C,00,05", CommandStr(Idx))
-            Assert.Equal(New Byte() {1, 4, 1, &H2C, 0, 5}, CType(Driver.CommandCollection(Idx), Byte()).Take(6).ToArray)
+            Assert.Equal("10,04,01,2C,00,05", CommandStr(Idx))
+            Assert.Equal(New Byte() {16, 4, 1, &H2C, 0, 5}, CType(Driver.CommandCollection(Idx), Byte()).Take(6).ToArray)
+            ProgramFixture.CmdEdit(Sub(F)
+                                       ProgramFixture.Pick(F, Idx)
+                                       Assert.Equal({"16", "300"}, {F.txtSlaveID.Text, F.txtAddress.Text})
+                                   End Sub)
             Assert.Equal(5 * 2 + 5, Driver.ReceivedCollection(Idx).Length)
             ' Saving the first of two commands keeps its reply buffer first, where ReadValue looks.
             Dim First As String = CStr(Rows.Rows(0)("Index"))

@@ -13,16 +13,6 @@ Public Class ProgramFixture
 
     Public Sub New()
         If Main IsNot Nothing Then Exit Sub
-        ' A second driver on the same line, for 連線設定 to switch to; the shipped database has one.
-        Using Conn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(Application.StartupPath, "DataLog.mdb"))
-            Conn.Open()
-            Using Cmd As New Mono.Data.Sqlite.SqliteCommand("insert into DriverList values (2, ?, ?, ?, ?, ?, ?, ?)", Conn)
-                For Each Value In New Object() {"ComRTU", "ComRTU2", "COM1", "9600,0,8,0", "Modbus RTU", 1000, 300}
-                    Cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = Value})
-                Next
-                Cmd.ExecuteNonQuery()
-            End Using
-        End Using
         Dim UI As New Thread(Sub() DataLog.My.MyProject.Application.Run(New String() {}))
         UI.SetApartmentState(ApartmentState.STA)
         UI.IsBackground = True
