@@ -105,7 +105,7 @@ Public Class clsComClient
 
     ''' <summary>
     ''' In mode "W" ReadValue sends no more commands; the port closes once the poll in progress
-''' ends. ServiceStart lets the same thread go on polling.
+    ''' ends. ServiceStart lets the same thread go on polling.
     ''' </summary>
     Public Sub ServiceStop() Implements IDriver.ServiceStop
         NowMode = "W"
@@ -121,7 +121,7 @@ Public Class clsComClient
 
     ''' <summary>
     ''' Empties the receive buffer: returns "" at once when nothing is waiting (Mono's
-''' SerialPort.ReadExisting blocks until data arrives).
+    ''' SerialPort.ReadExisting blocks until data arrives).
     ''' </summary>
     Public Shadows Function ReadExisting() As String
         If Me.BytesToRead = 0 Then Return ""

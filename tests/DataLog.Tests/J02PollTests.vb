@@ -64,7 +64,7 @@ Public Class J02PollTests
         Assert.Equal(Expected, Decode(Regs, Tag))
     End Sub
 
-    Private Shared Function Decode(ByVal Regs As String, ByVal ParamArray Tags() As DataLog.clsTag) As String
+    Private Shared Function Decode(ByVal Regs As String, ByVal Tag As DataLog.clsTag) As String
         Dim Words() As String = Regs.Split(","c)
         Dim Driver As New DataLog.clsComRTU
         Driver.Add_Command("7", "01,03,00,64,00," & Hex(Words.Length).PadLeft(2, "0"c))
@@ -74,10 +74,8 @@ Public Class J02PollTests
             Reply(3 + i * 2) = Convert.ToByte(Words(i).Substring(0, 2), 16)
             Reply(4 + i * 2) = Convert.ToByte(Words(i).Substring(2, 2), 16)
         Next
-        For Each T In Tags
-            Driver.MyTagList("7").Add(T, T.ID)
-        Next
+        Driver.MyTagList("7").Add(Tag, Tag.ID)
         Driver.GetTagValue(1)
-        Return Tags(0).TagValue
+        Return Tag.TagValue
     End Function
 End Class
