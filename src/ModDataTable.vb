@@ -30,7 +30,7 @@ Module ModDataTable
     Public Sub Load_DataTableList()
         Try
             ' Columns are read by position: ID, name, RawID, table name, record cycle, then a
-            ' comma-separated tag list. Any error is swallowed and leaves the rows filled so far.
+            ' comma-separated tag list. Any error is shown and leaves the rows filled so far.
             Dim MyView As DataView = Get_DataTableSys("select * from DataTable order by id").DefaultView
             ' An empty result gives ReDim (-1), which is a valid zero-length array.
             ReDim DataTableList(MyView.Count - 1)
@@ -40,10 +40,10 @@ Module ModDataTable
                 DataTableList(i).RawID = MyView(i)(2)
                 DataTableList(i).TableName = MyView(i)(3)
                 DataTableList(i).RecCycle = MyView(i)(4)
-                DataTableList(i).Tags = Split(MyView(i)(5), ",")
+                DataTableList(i).Tags = Split(MyView(i)(5).ToString, ",")
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     ''' <summary>

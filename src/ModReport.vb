@@ -10,7 +10,11 @@ Module ModReport
         Dim reportStream As Stream = File.OpenRead(rdlc)
 
         Dim report As New XmlDocument
-        report.Load(reportStream)
+        Try
+            report.Load(reportStream)
+        Finally
+            reportStream.Close()
+        End Try
 
         ' OuterXml re-serialises the document, so the reader holds text rather than the file
         ' stream.

@@ -28,7 +28,7 @@ Public Class frmDataTableEdit
 
     Private Sub btnSetRecCycle_Click(sender As Object, e As EventArgs) Handles btnSetRecCycle.Click
         Try
-            ' Non-numeric text throws on conversion and the empty Catch drops it, so nothing is
+            ' Non-numeric text throws on conversion; the Catch shows the error and nothing is
             ' saved.
             If txtRecCycle.Text < 1 Or txtRecCycle.Text > 59 Then
                 MsgBox("範圍只能1~59分!!")
@@ -38,7 +38,7 @@ Public Class frmDataTableEdit
             DataTableList(0).RecCycle = txtRecCycle.Text
             MsgBox("設定完成!")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -61,6 +61,7 @@ Public Class frmDataTableEdit
             DataTableList(0).Tags = Split(sTags, ",")
             ' Single quotes are doubled so the list stays one SQL string literal.
             CommExcuteSys("update DataTable set TagStr='" & Replace(sTags, "'", "''") & "' where id=1")
+            ChkTableField(0)
             RebuildFiled()
             ChkTableField(0)
             MsgBox("設定完成!", vbInformation)
@@ -125,7 +126,7 @@ Public Class frmDataTableEdit
                             ' The default of 0 fills the new column in existing rows.
                             CommExcuteHis("Alter Table " & DataTableList(0).TableName & Now.Year & " add Tag" & dgvTagList.Rows.Item(ii).Cells(0).Value & "_RV Numeric (20,3) default 0")
                         Catch ex As Exception
-
+                            MsgBox(ex.Message, MsgBoxStyle.Critical)
                         End Try
                     End If
                 End If

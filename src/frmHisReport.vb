@@ -26,7 +26,7 @@ Public Class frmHisReport
                 MyTree.Nodes.Add(mynode)
                 mysubnode = MyTree.Nodes(MyTree.Nodes.Count - 1)
                 stringSplit = Split(DTList(1).Rows(i).Item("TagStr").ToString, ",")
-                If stringSplit.Length >= 1 Then
+                If stringSplit(0) <> "" Then
                     For j = 0 To stringSplit.Length - 1
                         mynode = New TreeNode
                         mynode.Text = Taglist(stringSplit(j)).DescName
@@ -36,6 +36,7 @@ Public Class frmHisReport
                 End If
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         ' This sits outside the Try, so a load error part way through still expands the partial
         ' tree.
@@ -117,6 +118,7 @@ Public Class frmHisReport
                     ReDim RPT_Param(0 To 3)
                     FName = "RPT_TChartAll.rdlc"
                 Case "圓餅圖報表"
+                    ReDim RPT_Param(0 To 3)
                     FName = "RPT_PChartAll.rdlc"
             End Select
             ' This name has to match the dataset name declared inside the loaded rdlc file.
@@ -135,6 +137,7 @@ Public Class frmHisReport
             rpview.LocalReport.SetParameters(RPT_Param)
             rpview.RefreshReport()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -80,7 +80,7 @@ Public Class frmReport1
                 MsgBox("選擇日期範圍無資料!", MsgBoxStyle.Critical)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 

@@ -97,6 +97,7 @@ Module modDataBase
         Try
             ' The Boolean result defaults to False when Create throws.
             Cat.Create("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + Application.StartupPath + "\His\" & DBName & ".mdb")
+            Cat.ActiveConnection.Close()
             Return True
         Catch ex As Exception
 
@@ -111,6 +112,7 @@ Module modDataBase
         Try
             tmpConn.ConnectionString = HisDBConnStr
             tmpConn.Open()
+            tmpConn.Close()
             Return True
         Catch ex As Exception
             Return False
@@ -125,6 +127,7 @@ Module modDataBase
         Try
             tmpConn.ConnectionString = RemoteDBConnStr
             tmpConn.Open()
+            tmpConn.Close()
             Return True
         Catch ex As Exception
             Return False
@@ -201,7 +204,7 @@ Module modDataBase
 
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -464,7 +467,8 @@ Module modDataBase
             MySystem.Record_Events("帳號編輯", "新增帳號", ID & "," & Name, LoginName)
             UserConn.Close()
         Catch ex As Exception
-
+            UserConn.Close()
+            Throw
         End Try
     End Sub
 
@@ -487,7 +491,7 @@ Module modDataBase
             MySystem.Record_Events("帳號編輯", "儲存帳號", ID & "," & Name, LoginName)
             UserConn.Close()
         Catch ex As Exception
-
+            UserConn.Close()
         End Try
     End Sub
 
@@ -505,7 +509,7 @@ Module modDataBase
 
             UserConn.Close()
         Catch ex As Exception
-
+            UserConn.Close()
         End Try
 
 

@@ -276,11 +276,16 @@ End Namespace
 Namespace Global.ADOX
 
     Public Class Catalog
+        ''' <summary>Like ADOX, the connection that Create leaves open on the new file.</summary>
+        Public ActiveConnection As Object
+
         ''' <summary>Makes the empty database file; like Jet, an existing file is an error.</summary>
         Public Sub Create(connectString As String)
             Dim path As String = Global.System.Data.OleDb.OleDbConnection.DataSource(connectString)
             If IO.File.Exists(path) Then Throw New IO.IOException("Database already exists: " & path)
             SqliteConnection.CreateFile(path)
+            ActiveConnection = New Global.System.Data.OleDb.OleDbConnection(connectString)
+            ActiveConnection.Open()
         End Sub
     End Class
 

@@ -41,7 +41,7 @@ Public Class J05J10J13DataTests
                                                   F.Close()
                                               End Sub)
             Assert.Equal({"範圍只能1~59分!!", "範圍只能1~59分!!", "設定完成!", "重整完成!", "設定完成!", "重整完成!"}, Msgs)
-            Assert.Equal({"Failed", "OK"}, Status)
+            Assert.Equal({"OK", "OK"}, Status)
             Assert.Equal(5L, ProgramFixture.SysRows("select RecCycle from DataTable where ID=1").Rows(0)(0))
             Assert.Equal(5, DataLog.ModDataTable.DataTableList(0).RecCycle)
             Assert.Contains(Tag.ID, Split(ProgramFixture.SysRows("select TagStr from DataTable where ID=1").Rows(0)(0), ","))

@@ -146,4 +146,15 @@ Public Class J14J15ReportTests
             Next
         End Try
     End Sub
+
+    <Fact>
+    Public Sub HistorySearchOverATableWithNoLoggedTagShowsItsError()
+        Assert.Single(ProgramFixture.OnUIMsg(Sub()
+                                                 ProgramFixture.Main.歷史資料報表ToolStripMenuItem.PerformClick()
+                                                 Dim F = DataLog.My.MyProject.Forms.frmHisReport
+                                                 F.MyTree.Nodes(0).Checked = True
+                                                 F.btnSearch.PerformClick()
+                                                 F.Close()
+                                             End Sub))
+    End Sub
 End Class
