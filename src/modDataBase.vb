@@ -345,11 +345,6 @@ Module modDataBase
         Dim SqlStr As String = "select * from [UserList] where id=@ID and pwd=@PWD"
         Dim dt As New DataTable
         Try
-            If ID = "admin" AndAlso PWD = "<ADMIN_PASSWORD>" Then
-                LoginName = "admin"
-                Position = "Admin"
-                Return True
-            Else
                 Dim ada As New OleDbDataAdapter(SqlStr, SysDBConnStr)
                 ' A Nothing ID or password is sent as an empty string rather than as a missing
                 ' parameter.
@@ -363,8 +358,6 @@ Module modDataBase
                     Position = dt.Rows(0).Item("Position")
                     Return True
                 End If
-
-            End If
         Catch ex As Exception
 
         End Try
