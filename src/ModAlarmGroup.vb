@@ -63,7 +63,8 @@ Module modAlarmGroup
 
     ''' <summary>
     ''' Handlers are detached first. An empty AlarmStr leaves the group with no alarms. If a key in
-    ''' AlarmStr is not in Taglist, the loop stops and the update and event below do not run.
+    ''' AlarmStr is not in Taglist, the loop stops, the update and event below do not run and the
+    ''' error goes to the caller.
     ''' </summary>
     Public Sub SaveAlarmGroupAlarm(ByVal ID As String, ByVal AlarmStr As String, ByVal LoginName As String)
         Try
@@ -78,13 +79,14 @@ Module modAlarmGroup
             CommExcuteSys("update AlarmGroupList set AlarmStr='" & Replace(AlarmStr, "'", "''") & "' where ID=" & ID)
             MySystem.Record_Events("警報群組設定", AlarmGroup.GroupName, "警報設定", LoginName)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
     Public Sub SaveAlarmGroupTel(ByVal ID As Short, ByVal TelStr As String, ByVal LoginName As String)
         Try
-            ' A numeric ID makes Collection.Item look up by 1-based position, not by key.
-            Dim AlarmGroup As clsAlarmGroup = AlarmGroupList.Item(ID)
+            ' Collection.Item takes a number as a 1-based position, so the ID goes in as its key.
+            Dim AlarmGroup As clsAlarmGroup = AlarmGroupList.Item(CStr(ID))
             AlarmGroup.SMSTelList = Split(TelStr, ",")
             CommExcuteSys("update AlarmGroupList set SMSTelStr='" & Replace(TelStr, "'", "''") & "' where ID=" & ID)
             MySystem.Record_Events("警報群組設定", AlarmGroup.GroupName, "電話設定", LoginName)
@@ -94,7 +96,7 @@ Module modAlarmGroup
 
     Public Sub SaveAlarmGroupName(ByVal ID As Short, ByVal Name As String, ByVal LoginName As String)
         Try
-            Dim AlarmGroup As clsAlarmGroup = AlarmGroupList.Item(ID)
+            Dim AlarmGroup As clsAlarmGroup = AlarmGroupList.Item(CStr(ID))
             ' The event logs the name held in memory, which this method does not change.
             CommExcuteSys("update AlarmGroupList set Name='" & Replace(Name, "'", "''") & "' where ID=" & ID)
             MySystem.Record_Events("警報群組設定", AlarmGroup.GroupName, "名稱設定", LoginName)

@@ -40,8 +40,8 @@ Public Class clsAlarmGroup
             RemoveAlarmHandler()
             For i = 0 To tmpAlarm.Length - 1
                 NewTag = Taglist.Item(tmpAlarm(i))
-                AddHandler NewTag.AlarmStatusChange, AddressOf AlarmStatusChange
                 tmpAlarmList.Add(NewTag, NewTag.ID)
+                AddHandler NewTag.AlarmStatusChange, AddressOf AlarmStatusChange
             Next
         Catch ex As Exception
 
@@ -49,8 +49,8 @@ Public Class clsAlarmGroup
     End Sub
     Public Sub AddAlarmHandler(ByVal Alarm As clsTag)
         Try
-            AddHandler Alarm.AlarmStatusChange, AddressOf AlarmStatusChange
             tmpAlarmList.Add(Alarm, Alarm.ID)
+            AddHandler Alarm.AlarmStatusChange, AddressOf AlarmStatusChange
         Catch ex As Exception
 
         End Try
@@ -95,11 +95,11 @@ Public Class clsAlarmGroup
                         If modSMS.MySMS.SMSType = "Send2BEM" Then
                             MySMS.SendAlarmMsg(Alarm.DescName, "")
                         Else
-                            ' Starts at 1, so SMSTelList(0) is never read. Each entry is a 1-based
-                            ' TelList row: "3" reads Rows(2). Non-numeric Tel values are skipped.
+                            ' Starts at 1, so SMSTelList(0) is never read. Each entry is a TelList
+                            ' ID: "3" reads the row with ID 3. Non-numeric Tel values are skipped.
                             For i = 1 To SMSTelList.Length - 1
-                                If IsNumeric(dtTelList.Rows(CInt(SMSTelList(i)) - 1).Item("Tel")) Then
-                                    MySMS.SendAlarmMsg(SendMsg, dtTelList.Rows(CInt(SMSTelList(i)) - 1).Item("Tel"))
+                                If IsNumeric(dtTelList.Select("ID=" & CInt(SMSTelList(i)))(0).Item("Tel")) Then
+                                    MySMS.SendAlarmMsg(SendMsg, dtTelList.Select("ID=" & CInt(SMSTelList(i)))(0).Item("Tel"))
                                 End If
                             Next
                         End If
@@ -119,8 +119,8 @@ Public Class clsAlarmGroup
                             MySMS.SendUNAlarmMsg(Alarm.DescName, "")
                         Else
                             For i = 1 To SMSTelList.Length - 1
-                                If IsNumeric(dtTelList.Rows(CInt(SMSTelList(i)) - 1).Item("Tel")) Then
-                                    MySMS.SendUNAlarmMsg(SendMsg, dtTelList.Rows(CInt(SMSTelList(i)) - 1).Item("Tel"))
+                                If IsNumeric(dtTelList.Select("ID=" & CInt(SMSTelList(i)))(0).Item("Tel")) Then
+                                    MySMS.SendUNAlarmMsg(SendMsg, dtTelList.Select("ID=" & CInt(SMSTelList(i)))(0).Item("Tel"))
                                 End If
                             Next
                         End If

@@ -42,7 +42,7 @@ Public Class clsComSMS
             Thread.IsBackground = True
             Thread.Start()
         Catch ex As Exception
-
+            RecordEvents("簡訊發送", "發送失敗", ex.Message, "")
         End Try
     End Sub
     Public Function SendMsg(ByVal SMS As SMSMsg_Type) As Boolean
@@ -144,11 +144,15 @@ Public Class clsComSMS
                 If MsgList IsNot Nothing AndAlso MsgList.Count > 0 Then
                     If TryCount > 3 Then
                         TryCount = 0
-                        MsgList.RemoveAt(0)
+                        SyncLock MsgList
+                            MsgList.RemoveAt(0)
+                        End SyncLock
                     Else
                         If SendMsg(MsgList(0)) = True Then
                             TryCount = 0
-                            MsgList.RemoveAt(0)
+                            SyncLock MsgList
+                                MsgList.RemoveAt(0)
+                            End SyncLock
                         Else
                             TryCount += 1
                             DelayTime(1000)
@@ -184,7 +188,9 @@ Public Class clsComSMS
             Dim T As New SMSMsg_Type
             T.Tel = Tel
             T.Msg = Msg
-            MsgList.Add(T)
+            SyncLock MsgList
+                MsgList.Add(T)
+            End SyncLock
         Catch ex As Exception
 
         End Try

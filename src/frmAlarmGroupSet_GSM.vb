@@ -25,6 +25,7 @@ Partial Public Class frmAlarmGroupSet_GSM
                 flpTelChk.Controls.Add([CType])
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -33,6 +34,7 @@ Partial Public Class frmAlarmGroupSet_GSM
             MySMS.SendAlarmMsg(txtCOMMsg.Text, txtCOMTel.Text)
             MsgBox("命令送出")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -50,7 +52,7 @@ Partial Public Class frmAlarmGroupSet_GSM
             Next
             For i = 1 To SelAlarmGroup.SMSTelList.Length - 1 '這段主要是顯示目前選中的群組資料
                 RC = flpTelChk.Controls("TelChk" & SelAlarmGroup.SMSTelList(i))
-                RC.Checked = True
+                If RC IsNot Nothing Then RC.Checked = True
             Next
 
             '------------------------------------------------------------------
@@ -81,15 +83,15 @@ Partial Public Class frmAlarmGroupSet_GSM
         Try
             SelAlarmGroup.GroupName = txtName.Text
             SaveAlarmGroupName(SelAlarmGroup.ID, txtName.Text, LoginName)
+            Dim Sel As Integer = lbAlarmGroupList.SelectedIndex
             lbAlarmGroupList.Items.Clear()
             For i = 1 To AlarmGroupList.Count
                 lbAlarmGroupList.Items.Add(AlarmGroupList(i).GroupName)
             Next
-            ' Assumes a group's ID equals its 1-based position in AlarmGroupList.
-            lbAlarmGroupList.SelectedIndex = SelAlarmGroup.ID - 1
+            lbAlarmGroupList.SelectedIndex = Sel
             MsgBox("名稱設定完成!", MsgBoxStyle.Information)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -102,15 +104,15 @@ Partial Public Class frmAlarmGroupSet_GSM
             For i As Short = 0 To flpTelChk.Controls.Count - 1
                 RC = flpTelChk.Controls(i)
                 If RC.Checked Then
-                    ' Saves the 1-based panel position with a leading comma, e.g. boxes 1 and 3
-                    ' give ",1,3". The click handler reads these back as TelList IDs in "TelChk"
-                    ' names, so position and ID must agree.
-                    sTmp = sTmp & "," & i + 1
+                    ' Saves the TelList ID from the box's "TelChk" name with a leading comma, e.g.
+                    ' IDs 1 and 3 give ",1,3"; the click handler finds the boxes by these names.
+                    sTmp = sTmp & "," & Mid(RC.Name, 7)
                 End If
             Next
             SaveAlarmGroupTel(SelAlarmGroup.ID, sTmp, LoginName)
             MsgBox("電話設定完成!", MsgBoxStyle.Information)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -131,6 +133,7 @@ Partial Public Class frmAlarmGroupSet_GSM
             SaveAlarmGroupAlarm(SelAlarmGroup.ID, sTmp, LoginName)
             MsgBox("警報設定完成!", MsgBoxStyle.Information)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

@@ -95,7 +95,8 @@ Public Class frmMain
     Public Delegate Sub ServerConnCB(ByVal LastTime As DateTime, ByVal ErrMsg As String)
 
     ''' <summary>
-    ''' The SMS is always sent on the UI thread. Any exception from sending is swallowed.
+    ''' The SMS is always sent on the UI thread. An exception from sending is logged as a 簡訊發送
+    ''' event.
     ''' </summary>
     Public Sub SendSMsg(ByVal Msg As String, ByVal Tel As String)
         ' InvokeRequired required compares the thread ID of the
@@ -109,6 +110,7 @@ Public Class frmMain
                 MySMS.SendAlarmMsg(Msg, Tel)
             End If
         Catch ex As Exception
+            RecordEvents("簡訊發送", "發送失敗", ex.Message, "")
         End Try
     End Sub
 

@@ -13,11 +13,12 @@ Public Class frmSMSSet
             cbSMSList.Text = MySMS.Name
             SelSMS = SMSList(cbSMSList.SelectedValue)
 
+            If tmpUC IsNot Nothing Then tmpUC.Dispose()
             tmpUC = New UCSMSSet() With {.Dock = DockStyle.Fill, .SelSMS = SelSMS}
             GroupBox1.Controls.Clear()
             GroupBox1.Controls.Add(tmpUC)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -25,6 +26,7 @@ Public Class frmSMSSet
         Try
 
             SelSMS = SMSList(cbSMSList.SelectedValue)
+            If tmpUC IsNot Nothing Then tmpUC.Dispose()
             tmpUC = New UCSMSSet() With {.Dock = DockStyle.Fill, .SelSMS = SelSMS}
             GroupBox1.Controls.Clear()
             GroupBox1.Controls.Add(tmpUC)
@@ -62,7 +64,7 @@ Public Class frmSMSSet
             MsgBox("設定成功!")
             Me.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -81,7 +83,7 @@ Public Class frmSMSSet
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\bemcfg.ini", tmpStr, False)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

@@ -47,4 +47,24 @@ Public Class J12AlarmGroupTests
         Assert.Equal(0, Group.tmpAlarmList.Count)
         Assert.Equal("", ProgramFixture.SysRows("select * from AlarmGroupList where ID=1").Rows(0)("AlarmStr").ToString)
     End Sub
+
+    ''' <summary>A tag deleted in 測點設定 while 警報群組設定 is open, then ticked and saved there.</summary>
+    <Fact>
+    Public Sub SavingADeletedTagIsReportedNotShownAsDone()
+        Dim Tag = ProgramFixture.AddTag("J12刪除", "AI", "92")
+        Dim F As DataLog.frmAlarmGroupSet_GSM = Nothing
+        ProgramFixture.OnUIMsg(Sub()
+                                   ProgramFixture.Main.ToolStripMenuItem1.PerformClick()
+                                   F = Application.OpenForms.OfType(Of DataLog.frmAlarmGroupSet_GSM).First
+                                   F.lbAlarmGroupList.SelectedIndex = 0
+                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.lbAlarmGroupList, New Object() {EventArgs.Empty})
+                               End Sub)
+        ProgramFixture.DeleteTag(Tag)
+        Dim Msgs = ProgramFixture.OnUIMsg(Sub()
+                                              F.clbAlarmList.SetItemChecked(F.clbAlarmList.Items.IndexOf(Tag), True)
+                                              F.btnSMSSet.PerformClick()
+                                              F.Close()
+                                          End Sub)
+        Assert.NotEqual("警報設定完成!", Assert.Single(Msgs))
+    End Sub
 End Class
