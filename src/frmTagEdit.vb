@@ -86,13 +86,15 @@ Public Class frmTagEdit
 
 
             DA.Fill(DT)
+            ' DT keeps every driver's rows; the list shows this driver's tags only.
+            DT.DefaultView.RowFilter = "DriverID=" & MyDriver.ID
             ListBox1.DataSource = DT
             ListBox1.DisplayMember = "DescName"
             ListBox1.ValueMember = "index"
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -100,6 +102,9 @@ Public Class frmTagEdit
         Try
             ' tmpUCTagDI or tmpUCTagAI must already exist, created by ShowUC for the current mode.
             Dim tmpdatarow As DataRow = CType(ListBox1.SelectedItem, DataRowView).Row
+            ' The selection can change without a click (keyboard, or after 新增), so the tag is
+            ' taken from the selected row.
+            SelTag = Taglist.Item(CStr(tmpdatarow("index")))
             tmpdatarow("ConnStr") = cbCmdList.SelectedValue
             tmpdatarow("DescName") = txtDescName.Text
             tmpdatarow("AlarmYN") = chkAlarmYN.Checked
@@ -167,7 +172,8 @@ Public Class frmTagEdit
             MsgBox("儲存成功!")
 
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -193,7 +199,7 @@ Public Class frmTagEdit
                         Case "ON"
                             tmpdatarow("HH") = 0
                             tmpdatarow("LL") = 0
-                        Case "OFF"
+                        Case Else
                             tmpdatarow("HH") = 1
                             tmpdatarow("LL") = 1
                     End Select
@@ -224,6 +230,7 @@ Public Class frmTagEdit
             ' is replaced.
             DT = New DataTable
             DA.Fill(DT)
+            DT.DefaultView.RowFilter = "DriverID=" & MyDriver.ID
             NewTag.ID = DT.Rows(DT.Rows.Count - 1).Item("index")
             NewTag.ConnStr = tmpdatarow("ConnStr")
             NewTag.TagName = tmpdatarow("TagName")
@@ -245,12 +252,13 @@ Public Class frmTagEdit
             ListBox1.DataSource = DT
             ListBox1.DisplayMember = "DescName"
             ListBox1.ValueMember = "index"
-            ListBox1.SelectedIndex = DT.Rows.Count - 1
+            ListBox1.SelectedIndex = DT.DefaultView.Count - 1
             frmMain.NewTagList(NewTag)
             MyDriver.Add_TagName(NewTag.ConnStr, NewTag.ID)
             MsgBox("新增完成!")
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -271,7 +279,7 @@ Public Class frmTagEdit
             lblTagID.Text = ""
             MsgBox("刪除完成!")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -289,12 +297,14 @@ Public Class frmTagEdit
         Try
             Select Case cbDataMode.Text
                 Case "DI"
+                    If tmpUCTagDI IsNot Nothing Then tmpUCTagDI.Dispose()
                     tmpUCTagDI = New UCTagDI
                     tmpUCTagDI.Dock = DockStyle.Fill
                     tmpUCTagDI.SelTag = SelTag
                     GroupBox1.Controls.Clear()
                     GroupBox1.Controls.Add(tmpUCTagDI)
                 Case "AI"
+                    If tmpUCTagAI IsNot Nothing Then tmpUCTagAI.Dispose()
                     tmpUCTagAI = New UCTagAI
                     tmpUCTagAI.Dock = DockStyle.Fill
                     tmpUCTagAI.SelTag = SelTag
@@ -309,6 +319,11 @@ Public Class frmTagEdit
     End Sub
 
     Private Sub cbDataMode_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDataMode.SelectedValueChanged
+    End Sub
+
+    Private Sub frm_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        ' Drops the hookup, so the tag no longer keeps or calls the closed form.
+        SelTag = Nothing
     End Sub
 
     Private Sub SelTag_AlarmStatusChange(ByVal Tag As clsTag) Handles SelTag.AlarmStatusChange

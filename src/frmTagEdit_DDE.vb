@@ -40,6 +40,11 @@ Public Class frmTagEdit_DDE
         ShowValue()
     End Sub
 
+    Private Sub frm_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+        ' Drops the hookup, so the tag no longer keeps or calls the closed form.
+        SelTag = Nothing
+    End Sub
+
     Private Sub ListBox1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ListBox1.Click
         Try
             Dim SelRow As DataRowView
@@ -75,17 +80,22 @@ Public Class frmTagEdit_DDE
             Comm = New OleDbCommandBuilder(DA)
 
             DA.Fill(DT)
+            ' The list shows this driver's tags only.
+            DT.DefaultView.RowFilter = "DriverID=" & MyDriver.ID
             ListBox1.DataSource = DT
             ListBox1.DisplayMember = "DescName"
             ListBox1.ValueMember = "index"
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         Try
+            ' Arrow keys change the selection without a click, so the tag is taken from the
+            ' selected row.
+            SelTag = Taglist(CStr(CType(ListBox1.SelectedItem, DataRowView).Item("index")))
             ' The name is checked only when it changed, so saving a tag under its own name does
             ' not match itself.
             If SelTag.TagName <> txtTagName.Text Then
@@ -157,7 +167,8 @@ Public Class frmTagEdit_DDE
             MsgBox("儲存成功!")
 
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -175,6 +186,7 @@ Public Class frmTagEdit_DDE
 
             Dim tmpR As DataRow
             tmpR = DT.NewRow
+            tmpR("DriverID") = MyDriver.ID
             tmpR("ConnStr") = ""
             tmpR("DescName") = txtDescName.Text
             tmpR("AlarmYN") = chkAlarmYN.Checked
@@ -191,7 +203,7 @@ Public Class frmTagEdit_DDE
                         Case "ON"
                             tmpR("HH") = 0
                             tmpR("LL") = 0
-                        Case "OFF"
+                        Case Else
                             tmpR("HH") = 1
                             tmpR("LL") = 1
                     End Select
@@ -211,6 +223,7 @@ Public Class frmTagEdit_DDE
             ' re-bound below because DT is now a new object.
             DT = New DataTable
             DA.Fill(DT)
+            DT.DefaultView.RowFilter = "DriverID=" & MyDriver.ID
             tmpTag.ID = DT.Rows(DT.Rows.Count - 1)("index")
             tmpTag.ConnStr = tmpR("ConnStr")
             tmpTag.TagName = tmpR("TagName")
@@ -232,16 +245,19 @@ Public Class frmTagEdit_DDE
             ListBox1.DataSource = DT
             ListBox1.DisplayMember = "DescName"
             ListBox1.ValueMember = "index"
-            ListBox1.SelectedIndex = DT.Rows.Count - 1
+            ListBox1.SelectedIndex = DT.DefaultView.Count - 1
             frmMain.NewTagList(tmpTag)
             MsgBox("新增完成!")
         Catch ex As Exception
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDel.Click
         Try
             Dim SelRow As DataRow = CType(ListBox1.SelectedItem, DataRowView).Row
+            SelTag = Taglist(CStr(SelRow.Item("index")))
             frmMain.RemoveTagList(SelRow.Item("index"))
             MyDriver.Remove_TagName(SelTag.ID, SelTag.TagName)
 
@@ -252,7 +268,7 @@ Public Class frmTagEdit_DDE
             DA.Update(DT)
             MsgBox("刪除完成!")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -270,10 +286,12 @@ Public Class frmTagEdit_DDE
                 Case "DI"
                     ' Each switch builds a new panel. Save and add read whichever field matches
                     ' cbDataMode, so the other field may hold an older panel.
+                    If tmpUCTagDI IsNot Nothing Then tmpUCTagDI.Dispose()
                     tmpUCTagDI = New UCTagDI_DDE With {.Dock = DockStyle.Fill, .SelTag = SelTag}
                     GroupBox1.Controls.Clear()
                     GroupBox1.Controls.Add(tmpUCTagDI)
                 Case "AI"
+                    If tmpUCTagAI IsNot Nothing Then tmpUCTagAI.Dispose()
                     tmpUCTagAI = New UCTagAI_DDE With {.Dock = DockStyle.Fill, .SelTag = SelTag}
                     GroupBox1.Controls.Clear()
                     GroupBox1.Controls.Add(tmpUCTagAI)

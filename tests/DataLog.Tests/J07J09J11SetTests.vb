@@ -122,4 +122,41 @@ Public Class J07J09J11SetTests
         Assert.False(DataLog.modTag.Taglist.Contains(DI.ID))
         Assert.Null(GridRow(DI))
     End Sub
+
+    <Fact>
+    Public Sub J11TagEditSavesTheSelectedRowsTagAndListsThisDriversTagsOnly()
+        Dim A = ProgramFixture.AddTag("J11甲", "AI", "5", HH:=80)
+        Dim B = ProgramFixture.AddTag("J11乙", "DI", "6", AlarmMode:="")
+        Dim OpenTagEdit = Function() As DataLog.frmTagEdit
+                              ProgramFixture.Main.測點設定ToolStripMenuItem.PerformClick()
+                              Return DataLog.My.MyProject.Forms.frmTagEdit
+                          End Function
+        Try
+            ' B was added with no alarm mode picked. A is clicked, then the keyboard selects B (no
+            ' click); B is saved, then an HH that is no number.
+            Dim Msgs = ProgramFixture.OnUIMsg(Sub()
+                                                  Dim F = OpenTagEdit()
+                                                  Dim Items = F.ListBox1.Items.Cast(Of DataRowView).ToList
+                                                  F.ListBox1.SelectedIndex = Items.FindIndex(Function(r) CStr(r("index")) = A.ID)
+                                                  GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+                                                  F.ListBox1.SelectedIndex = Items.FindIndex(Function(r) CStr(r("index")) = B.ID)
+                                                  Dim P As DataLog.UCTagAI = F.GroupBox1.Controls(0)
+                                                  P.txtHH.Text = "90"
+                                                  F.btnSave.PerformClick()
+                                                  P.txtHH.Text = "x"
+                                                  F.btnSave.PerformClick()
+                                              End Sub)
+            Assert.Equal(2, Msgs.Count)
+            Assert.Equal("儲存成功!", Msgs(0))
+            Assert.Equal({80.0!, 90.0!}, {A.HH, B.HH})
+            Assert.Equal({"設定完成"}, PickDriver("ComRTU2"))
+            Dim Listed As List(Of DataRowView) = Nothing
+            ProgramFixture.OnUIMsg(Sub() Listed = OpenTagEdit().ListBox1.Items.Cast(Of DataRowView).ToList)
+            Assert.DoesNotContain(Listed, Function(r) CStr(r("index")) = A.ID)
+        Finally
+            PickDriver("ComRTU")
+            ProgramFixture.DeleteTag(A)
+            ProgramFixture.DeleteTag(B)
+        End Try
+    End Sub
 End Class

@@ -98,7 +98,7 @@ Public Class ProgramFixture
     ''' Adds a tag through 測點設定 (frmTagEdit's 新增) the way a user does, and returns it. Mode is
     ''' "AI" or "DI"; for DI, Address is the register and Bit the bit.
     ''' </summary>
-    Public Shared Function AddTag(ByVal Desc As String, ByVal Mode As String, ByVal Address As String, Optional ByVal HH As Single = 100, Optional ByVal LL As Single = 0, Optional ByVal AlarmYN As Boolean = False, Optional ByVal SMSYN As Boolean = False, Optional ByVal DataType As String = "UInt16", Optional ByVal Bit As Integer = 0, Optional ByVal Delay As Integer = 0) As DataLog.clsTag
+    Public Shared Function AddTag(ByVal Desc As String, ByVal Mode As String, ByVal Address As String, Optional ByVal HH As Single = 100, Optional ByVal LL As Single = 0, Optional ByVal AlarmYN As Boolean = False, Optional ByVal SMSYN As Boolean = False, Optional ByVal DataType As String = "UInt16", Optional ByVal Bit As Integer = 0, Optional ByVal Delay As Integer = 0, Optional ByVal AlarmMode As String = "ON") As DataLog.clsTag
         Dim Before As Integer = DataLog.modTag.Taglist.Count
         OnUIMsg(Sub()
                     Dim F As DataLog.frmTagEdit = DataLog.My.MyProject.Forms.frmTagEdit
@@ -124,7 +124,7 @@ Public Class ProgramFixture
                     Else
                         Dim Panel As DataLog.UCTagDI = F.GroupBox1.Controls(0)
                         Panel.txtTagName.Text = Address
-                        Panel.cbAlarmMode.Text = "ON"
+                        Panel.cbAlarmMode.Text = AlarmMode
                         Panel.cbBit.Text = Bit
                         Panel.txtOFFUnitName.Text = "OFF"
                         Panel.txtONUnitName.Text = "ON"
