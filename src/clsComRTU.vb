@@ -146,18 +146,18 @@ Public Class clsComRTU
         Dim NowTime, NowTime1 As DateTime
         Dim TempData() As Byte
         Try
-            ReDim data(6)
+            ReDim data(5)
             Array.Copy(CommandCollection(CInt(Connstr)), data, 6)
-            data(2) = 6
+            data(1) = 6
             ' On little-endian hosts GetBytes puts the low byte first, so index 1 is sent first to
             ' get high-byte-first order.
             TempData = BitConverter.GetBytes(CShort(Paramstr))
-            data(3) = TempData(1)
-            data(4) = TempData(0)
+            data(2) = TempData(1)
+            data(3) = TempData(0)
             TempData = BitConverter.GetBytes(CShort(Value))
-            data(5) = TempData(1)
-            data(6) = TempData(0)
-            ReDim Preserve data(6)
+            data(4) = TempData(1)
+            data(5) = TempData(0)
+            ReDim Preserve data(5)
             CRC16(data)
             NowMode = "W"
             ' Wait for any poll in progress to end. ReadValue sets "Ready" again after its
@@ -167,7 +167,7 @@ Public Class clsComRTU
             End While
             NowTime1 = Now
             ' The request is resent until TimeOut passes. Each attempt waits up to PollTime for a
-            ' reply that passes the CRC check.
+            ' reply (function 06 echoes the request) that passes the CRC check; none by then throws.
             While (Now - NowTime1).TotalMilliseconds <= TimeOut
                 Call DiscardInBuffer()
                 Call DiscardOutBuffer()
@@ -175,10 +175,10 @@ Public Class clsComRTU
                 NowTime = Now
                 Call Write(data, 0, data.Length)
                 While (Now - NowTime).TotalMilliseconds <= PollTime
-                    If BytesToRead >= data.Length - 1 Then
-                        ReDim data(BytesToRead - 1)
-                        Call Read(data, 0, BytesToRead)
-                        If ChkCRC16(data) Then
+                    If BytesToRead >= data.Length Then
+                        ReDim TempData(BytesToRead - 1)
+                        Call Read(TempData, 0, TempData.Length)
+                        If ChkCRC16(TempData) Then
                             GoTo ExitNow
                         End If
                     Else
@@ -188,10 +188,14 @@ Public Class clsComRTU
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(1)
             End While
+            Throw New TimeoutException
         Catch ex As Exception
-
+            NowMode = "R"
+            NowState = "Ready"
+            Throw
         End Try
-' Both a verified reply and any exception end up here, so polling always resumes in "R" mode.
+' A verified reply ends up here and an exception resets the same in the Catch, so polling always
+' resumes in "R" mode.
 ExitNow:
         NowMode = "R"
         NowState = "Ready"
@@ -254,24 +258,23 @@ ExitNow:
                             tag.TagValue = Mid(strbin, 16 - tag.Length, 1)
                         Case "Float", "Float Inverse"
                             ReDim data(3)
-                            ' Float tags step four bytes per TagName unit past the three header
-                            ' bytes.
-                            data(3) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 2)
-                            data(2) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 3)
-                            data(1) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 0)
-                            data(0) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 1)
+                            ' Float tags step two bytes per register past the three header bytes.
+                            data(3) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 2)
+                            data(2) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 3)
+                            data(1) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 0)
+                            data(0) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 1)
                             ' "Float Inverse" takes the four bytes high byte first in wire order.
                             ' Plain "Float" takes the second register as the high word.
                             If tag.DataType = "Float Inverse" Then
-                                data(1) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 2)
-                                data(0) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 3)
-                                data(3) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 0)
-                                data(2) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 1)
+                                data(1) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 2)
+                                data(0) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 3)
+                                data(3) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 0)
+                                data(2) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 1)
                             Else
-                                data(3) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 2)
-                                data(2) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 3)
-                                data(1) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 0)
-                                data(0) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 4 + 3 + 1)
+                                data(3) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 2)
+                                data(2) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 3)
+                                data(1) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 0)
+                                data(0) = ReceivedCollection(CmdID)(CInt(tag.TagName - Addr) * 2 + 3 + 1)
                             End If
                             Value = BitConverter.ToSingle(data, 0)
                             tag.TagValue = Format(Value, tag.strdecimal)

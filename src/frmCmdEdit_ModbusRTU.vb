@@ -29,6 +29,7 @@ Public Class frmCmdEdit_ModbusRTU
 
     Private Sub frm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
+            cbFunction.SelectedIndex = 0
             DA = New OleDbDataAdapter("select * from CommandList  order by DriverID,[Index]", SysDBConnStr)
             Comm = New OleDbCommandBuilder(DA)
             DA.Fill(DT)
@@ -42,14 +43,14 @@ Public Class frmCmdEdit_ModbusRTU
             cbDrvierName.DisplayMember = "Name"
             cbDrvierName.ValueMember = "ID"
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             Dim SelRow As DataRow = CType(ListBox1.SelectedItem, DataRowView).Row
-            SelDriver = DriverList.Item(cbDrvierName.SelectedValue)
+            SelDriver = DriverList.Item(SelRow("DriverID"))
 
             Dim Data() As String = Split(SelRow("Commandstr"), ",")
             Data(0) = Hex(txtSlaveID.Text).PadLeft(2, "0")
@@ -79,7 +80,8 @@ Public Class frmCmdEdit_ModbusRTU
             SelDriver.Update_Command(SelRow("index"), cmd)
             MsgBox("儲存完成!")
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -108,14 +110,14 @@ Public Class frmCmdEdit_ModbusRTU
             DT.Rows.Add(AddRow)
             DA.Update(DT)
 
-            ' Re-read so the new row has the Index the database assigned. The last row in
-            ' DriverID,[Index] order is taken as the new one.
+            ' Re-read so the new row has the Index the database assigned. The database numbers
+            ' rows upward, so the row with the highest Index is the new one.
             DT = New DataTable
             DA.Fill(DT)
             ListBox1.DataSource = DT
             ListBox1.DisplayMember = "DescName"
             ListBox1.ValueMember = "index"
-            ListBox1.SelectedIndex = DT.Rows.Count - 1
+            ListBox1.SelectedValue = DT.Compute("max([Index])", "")
 
             AddRow = CType(ListBox1.SelectedItem, DataRowView).Row
             lblCmdID.Text = AddRow("Index")
@@ -124,7 +126,8 @@ Public Class frmCmdEdit_ModbusRTU
             MyDriver.Add_Command(AddRow("index"), cmd)
             MsgBox("新增完成!")
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -141,7 +144,7 @@ Public Class frmCmdEdit_ModbusRTU
             MsgBox("刪除完成!")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

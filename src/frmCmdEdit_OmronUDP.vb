@@ -32,6 +32,7 @@ Public Class frmCmdEdit_OmronUDP
 
     Private Sub frmCmdEdit_OmronUDP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            cbDataType.SelectedIndex = 0
             DA = New OleDb.OleDbDataAdapter("select * from CommandList where DriverID=? order by [Index]", SysDBConnStr)
             DA.SelectCommand.Parameters.AddWithValue("DriverID", CStr(MyDriver.ID))
             Comm = New OleDb.OleDbCommandBuilder(DA)
@@ -40,7 +41,7 @@ Public Class frmCmdEdit_OmronUDP
             ListBox1.DisplayMember = "DescName"
             ListBox1.ValueMember = "index"
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -57,8 +58,8 @@ Public Class frmCmdEdit_OmronUDP
                     strAry(12) = 30
             End Select
             Dim data() As Byte
-            ' CUShort limits input to 0 to 65535. Anything else throws, and the empty Catch means
-            ' nothing is saved and no message appears.
+            ' CUShort limits input to 0 to 65535. Anything else throws, and the Catch shows the
+            ' error with nothing saved.
             data = BitConverter.GetBytes(CUShort(txtSPoint.Text))
             ' On a little-endian machine data(1) is the high byte. Hex writes no leading zero,
             ' e.g. 500 becomes "1","F4".
@@ -77,7 +78,8 @@ Public Class frmCmdEdit_OmronUDP
             MyDriver.Update_Command(DR("index"), strCmd)
             MsgBox("儲存完成!")
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -117,7 +119,8 @@ Public Class frmCmdEdit_OmronUDP
             MyDriver.Add_Command(DR("index"), strCmd)
             MsgBox("新增完成!")
         Catch ex As Exception
-
+            DT.RejectChanges()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -133,7 +136,7 @@ Public Class frmCmdEdit_OmronUDP
             DA.Update(DT)
             MsgBox("刪除完成!")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 End Class

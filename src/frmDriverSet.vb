@@ -19,7 +19,7 @@ Public Class frmDriverSet
             GroupBox1.Controls.Clear()
             GroupBox1.Controls.Add(tmpUC)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub cbDriverList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDriverList.SelectedIndexChanged
@@ -32,7 +32,7 @@ Public Class frmDriverSet
             GroupBox1.Controls.Clear()
             GroupBox1.Controls.Add(tmpUC)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -75,7 +75,7 @@ Public Class frmDriverSet
             frmMain.tsslblDriver.Text = "連線方式:" & MyDriver.Name & "(" & MyDriver.Port & ":" & MyDriver.Connstr & ")"
             Me.Dispose()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
    

@@ -81,6 +81,7 @@ Module modSys
             doConn.Update(dt)
             RecordEvents("簡訊機設定", "通訊埠", SmsComPort, LoginName)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     ''' <summary>

@@ -58,6 +58,7 @@ Public Class J02PollTests
     <InlineData("UInt32", "0001,0002", 0, 1, "0", "65538")>
     <InlineData("UInt16", "0000,04D2", 1, 10, "0.0", "123.4")>
     <InlineData("Float", "0000,3FC0", 0, 1, "0.00", "1.50")>
+    <InlineData("Float", "0000,0000,0000,3FC0", 2, 1, "0.00", "1.50")>
     <InlineData("Float Inverse", "3FC0,0000", 0, 1, "0.00", "1.50")>
     Public Sub GetTagValueDecodesEachDataType(ByVal DataType As String, ByVal Regs As String, ByVal Offset As Integer, ByVal Unit As Single, ByVal Dec As String, ByVal Expected As String)
         Dim Tag As New DataLog.clsTag With {.ID = "1", .TagName = 100 + Offset, .DataType = DataType, .Unit = Unit, .strdecimal = Dec}

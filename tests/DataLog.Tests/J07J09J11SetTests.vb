@@ -56,6 +56,14 @@ Public Class J07J09J11SetTests
         Assert.True(ProgramFixture.WaitFor(Function() Before.IsOpen, 10))
     End Sub
 
+    <Fact>
+    Public Sub J07ANonNumericTimeoutGivesAMessage()
+        Dim Msgs = SetDriverTimes("abc", "300")
+        ProgramFixture.OnUI(Sub() DataLog.My.MyProject.Forms.frmDriverSet.Close())
+        Assert.Equal(1, Msgs.Count)
+        Assert.NotEqual("設定完成", Msgs(0))
+    End Sub
+
     ''' <summary>Opens 簡訊設定 from the menu, checks the shown port and saves Port.</summary>
     Private Function SetSMSPort(ByVal Port As String, ByVal Shown As String) As List(Of String)
         Return ProgramFixture.OnUIMsg(Sub()

@@ -44,6 +44,14 @@ Public Class J08CommandTests
                                        Assert.Equal({"16", "300"}, {F.txtSlaveID.Text, F.txtAddress.Text})
                                    End Sub)
             Assert.Equal(5 * 2 + 5, Driver.ReceivedCollection(Idx).Length)
+            ' Another driver picked in the combo: the command stays with the driver its row names.
+            Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                              ProgramFixture.Pick(F, Idx)
+                                                              F.cbDrvierName.SelectedIndex = 1
+                                                              F.txtLength.Text = "6"
+                                                              F.btnSave.PerformClick()
+                                                          End Sub))
+            Assert.Equal(6, CType(Driver.CommandCollection(Idx), Byte())(5))
             ' Saving the first of two commands keeps its reply buffer first, where ReadValue looks.
             Dim First As String = CStr(Rows.Rows(0)("Index"))
             Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
@@ -63,5 +71,26 @@ Public Class J08CommandTests
             Assert.False(Rows.Rows.Cast(Of DataRow).Any(Function(r) CStr(r("Index")) = Idx))
             Assert.False(Driver.CommandCollection.Contains(Idx) OrElse Driver.ReceivedCollection.Contains(Idx) OrElse Driver.MyTagList.Contains(Idx))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub NewWithNoFunctionPickedTakesTheFirstFunction()
+        Dim Idx As String = Nothing
+        Assert.Equal({"新增完成!"}, ProgramFixture.CmdEdit(Sub(F)
+                                                          F.txtDescName.Text = "J08預設"
+                                                          F.txtSlaveID.Text = "1"
+                                                          F.txtAddress.Text = "0"
+                                                          F.txtLength.Text = "8"
+                                                          F.btnNew.PerformClick()
+                                                          Idx = F.lblCmdID.Text
+                                                      End Sub))
+        Try
+            Assert.Equal("01,01,00,00,00,08", CommandStr(Idx))
+        Finally
+            ProgramFixture.CmdEdit(Sub(F)
+                                       ProgramFixture.Pick(F, Idx)
+                                       F.btnDel.PerformClick()
+                                   End Sub)
+        End Try
     End Sub
 End Class
