@@ -91,6 +91,7 @@ Module modAlarmGroup
             CommExcuteSys("update AlarmGroupList set SMSTelStr='" & Replace(TelStr, "'", "''") & "' where ID=" & ID)
             MySystem.Record_Events("警報群組設定", AlarmGroup.GroupName, "電話設定", LoginName)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -101,6 +102,7 @@ Module modAlarmGroup
             CommExcuteSys("update AlarmGroupList set Name='" & Replace(Name, "'", "''") & "' where ID=" & ID)
             MySystem.Record_Events("警報群組設定", AlarmGroup.GroupName, "名稱設定", LoginName)
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 

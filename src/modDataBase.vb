@@ -183,7 +183,8 @@ Module modDataBase
             SysCmd.CommandText = Sqlstr
             SysCmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            SysConn.Close()
+            Throw
         End Try
         If SysConn.State = Data.ConnectionState.Open Then
             SysConn.Close()
