@@ -66,7 +66,7 @@ Public Class frmDataTableEdit
             ChkTableField(0)
             MsgBox("設定完成!", vbInformation)
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
