@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Collection("Program")>
 Public Class J07J09J11SetTests
     ''' <summary>Opens 連線設定 from the menu, checks the panel, saves the given Timeout and PollTime.</summary>
@@ -111,7 +109,7 @@ Public Class J07J09J11SetTests
                                                   F = DataLog.My.MyProject.Forms.frmTagEdit
                                                   F.Show()
                                                   F.ListBox1.SelectedIndex = F.ListBox1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CStr(r("index")) = AI.ID)
-                                                  GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+                                                  ProgramFixture.Click(F.ListBox1)
                                                   Dim P As DataLog.UCTagAI = F.GroupBox1.Controls(0)
                                                   Assert.Equal({"3", "Int16", "80", "5"}, {P.txtTagName.Text, P.cbDataType.Text, P.txtHH.Text, P.txtLL.Text})
                                                   P.txtHH.Text = "90"
@@ -146,7 +144,7 @@ Public Class J07J09J11SetTests
                                                   Dim F = OpenTagEdit()
                                                   Dim Items = F.ListBox1.Items.Cast(Of DataRowView).ToList
                                                   F.ListBox1.SelectedIndex = Items.FindIndex(Function(r) CStr(r("index")) = A.ID)
-                                                  GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+                                                  ProgramFixture.Click(F.ListBox1)
                                                   F.ListBox1.SelectedIndex = Items.FindIndex(Function(r) CStr(r("index")) = B.ID)
                                                   Dim P As DataLog.UCTagAI = F.GroupBox1.Controls(0)
                                                   P.txtHH.Text = "90"

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Collection("Program")>
 Public Class J12AlarmGroupTests
     <Fact>
@@ -13,7 +11,7 @@ Public Class J12AlarmGroupTests
                                                   ProgramFixture.Main.ToolStripMenuItem1.PerformClick()
                                                   F = Application.OpenForms.OfType(Of DataLog.frmAlarmGroupSet_GSM).First
                                                   F.lbAlarmGroupList.SelectedIndex = 0
-                                                  GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.lbAlarmGroupList, New Object() {EventArgs.Empty})
+                                                  ProgramFixture.Click(F.lbAlarmGroupList)
                                                   F.txtName.Text = Name
                                                   F.btnSetName.PerformClick()
                                                   CType(F.flpTelChk.Controls(0), CheckBox).Checked = True
@@ -57,7 +55,7 @@ Public Class J12AlarmGroupTests
                                    ProgramFixture.Main.ToolStripMenuItem1.PerformClick()
                                    F = Application.OpenForms.OfType(Of DataLog.frmAlarmGroupSet_GSM).First
                                    F.lbAlarmGroupList.SelectedIndex = 0
-                                   GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.lbAlarmGroupList, New Object() {EventArgs.Empty})
+                                   ProgramFixture.Click(F.lbAlarmGroupList)
                                End Sub)
         ProgramFixture.DeleteTag(Tag)
         Dim Msgs = ProgramFixture.OnUIMsg(Sub()

@@ -51,7 +51,12 @@ Public Class ProgramFixture
     ''' <summary>Picks the command in the list as a click does, so the fields show it.</summary>
     Public Shared Sub Pick(ByVal F As DataLog.frmCmdEdit_ModbusRTU, ByVal Index As String)
         F.ListBox1.SelectedIndex = F.ListBox1.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CStr(r("index")) = Index)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListBox1, {EventArgs.Empty})
+        Click(F.ListBox1)
+    End Sub
+
+    ''' <summary>Raises the control's Click, as a mouse click on a picked list row does.</summary>
+    Public Shared Sub Click(ByVal C As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Runs the action on the program's UI thread, where its default form instances live.</summary>
