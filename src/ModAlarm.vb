@@ -111,40 +111,40 @@ Module ModAlarm
         ' The generated UPDATE used by da.Update requires the select to return a primary key.
         Dim BD As New System.Data.OleDb.OleDbCommandBuilder(da)
         Dim dt As New DataTable
-        Dim text As String
+        Dim ChangeMsg As String
 
         Try
             Alarm.ChkAlarm()
             ' OLE DB matches parameters by position to "?"; the name is not used.
             da.SelectCommand.Parameters.AddWithValue("@ID", CInt(Alarm.ID))
             da.Fill(dt)
-            If dt.Rows(0).Item("DescName") <> Alarm.DescName Then text = "警報訊息:" & dt.Rows(0).Item("DescName") & "->" & Alarm.DescName
+            If dt.Rows(0).Item("DescName") <> Alarm.DescName Then ChangeMsg = "警報訊息:" & dt.Rows(0).Item("DescName") & "->" & Alarm.DescName
             dt.Rows(0).Item("DescName") = Alarm.DescName
             ' UnitName and VoiceID go through ToString, so DBNull compares as an empty string.
-            If dt.Rows(0).Item("UnitName").ToString <> Alarm.UnitName Then text = text & ",單位名稱:" & dt.Rows(0).Item("UnitName") & "->" & Alarm.UnitName
+            If dt.Rows(0).Item("UnitName").ToString <> Alarm.UnitName Then ChangeMsg = ChangeMsg & ",單位名稱:" & dt.Rows(0).Item("UnitName") & "->" & Alarm.UnitName
             dt.Rows(0).Item("UnitName") = Alarm.UnitName
-            If dt.Rows(0).Item("strDecimal") <> Alarm.strdecimal Then text = text & ",小數點位數:" & dt.Rows(0).Item("strDecimal") & "->" & Alarm.strdecimal
+            If dt.Rows(0).Item("strDecimal") <> Alarm.strdecimal Then ChangeMsg = ChangeMsg & ",小數點位數:" & dt.Rows(0).Item("strDecimal") & "->" & Alarm.strdecimal
             dt.Rows(0).Item("strDecimal") = Alarm.strdecimal
-            If dt.Rows(0).Item("HH") <> Alarm.HH Then text = text & ",HH:" & dt.Rows(0).Item("HH") & "->" & Alarm.HH
+            If dt.Rows(0).Item("HH") <> Alarm.HH Then ChangeMsg = ChangeMsg & ",HH:" & dt.Rows(0).Item("HH") & "->" & Alarm.HH
             dt.Rows(0).Item("HH") = Alarm.HH
-            If dt.Rows(0).Item("LL") <> Alarm.LL Then text = text & ",LL:" & dt.Rows(0).Item("LL") & "->" & Alarm.LL
+            If dt.Rows(0).Item("LL") <> Alarm.LL Then ChangeMsg = ChangeMsg & ",LL:" & dt.Rows(0).Item("LL") & "->" & Alarm.LL
             dt.Rows(0).Item("LL") = Alarm.LL
-            If dt.Rows(0).Item("DataMode") <> Alarm.DataMode Then text = text & ",DataMode:" & dt.Rows(0).Item("DataMode") & "->" & Alarm.DataMode
+            If dt.Rows(0).Item("DataMode") <> Alarm.DataMode Then ChangeMsg = ChangeMsg & ",DataMode:" & dt.Rows(0).Item("DataMode") & "->" & Alarm.DataMode
             dt.Rows(0).Item("DataMode") = Alarm.DataMode
             ' Boolean settings are logged as 開啟/關閉.
-            If dt.Rows(0).Item("AlarmYN") <> Alarm.AlarmYN Then text = text & ",警報判斷:" & IIf(dt.Rows(0).Item("AlarmYN") = True, "開啟", "關閉") & "->" & IIf(Alarm.AlarmYN = True, "開啟", "關閉")
+            If dt.Rows(0).Item("AlarmYN") <> Alarm.AlarmYN Then ChangeMsg = ChangeMsg & ",警報判斷:" & IIf(dt.Rows(0).Item("AlarmYN") = True, "開啟", "關閉") & "->" & IIf(Alarm.AlarmYN = True, "開啟", "關閉")
             dt.Rows(0).Item("AlarmYN") = Alarm.AlarmYN
 
-            If dt.Rows(0).Item("SMSYN") <> Alarm.SMSYN Then text = text & ",簡訊發送:" & IIf(dt.Rows(0).Item("SMSYN") = True, "開啟", "關閉") & "->" & IIf(Alarm.SMSYN = True, "開啟", "關閉")
+            If dt.Rows(0).Item("SMSYN") <> Alarm.SMSYN Then ChangeMsg = ChangeMsg & ",簡訊發送:" & IIf(dt.Rows(0).Item("SMSYN") = True, "開啟", "關閉") & "->" & IIf(Alarm.SMSYN = True, "開啟", "關閉")
             dt.Rows(0).Item("SMSYN") = Alarm.SMSYN
 
-            If dt.Rows(0).Item("AlarmDelayTime") <> Alarm.AlarmDelayTime Then text = text & ",延遲判斷:" & dt.Rows(0).Item("AlarmDelayTime") & "->" & Alarm.AlarmDelayTime
+            If dt.Rows(0).Item("AlarmDelayTime") <> Alarm.AlarmDelayTime Then ChangeMsg = ChangeMsg & ",延遲判斷:" & dt.Rows(0).Item("AlarmDelayTime") & "->" & Alarm.AlarmDelayTime
             dt.Rows(0).Item("AlarmDelayTime") = Alarm.AlarmDelayTime
-            If dt.Rows(0).Item("VoiceID").ToString <> Alarm.VoiceID Then text = text & ",語音ID:" & dt.Rows(0).Item("VoiceID") & "->" & Alarm.VoiceID
+            If dt.Rows(0).Item("VoiceID").ToString <> Alarm.VoiceID Then ChangeMsg = ChangeMsg & ",語音ID:" & dt.Rows(0).Item("VoiceID") & "->" & Alarm.VoiceID
             dt.Rows(0).Item("VoiceID") = Alarm.VoiceID
 
             da.Update(dt)
-            RecordEvents("測點設定", Alarm.DescName, text, LoginName)
+            RecordEvents("測點設定", Alarm.DescName, ChangeMsg, LoginName)
             SaveAlarmSet = True
         Catch ex As Exception
         End Try

@@ -117,11 +117,11 @@ Module modAlarmGroup
     End Sub
 
     Public Sub SetTelList(ByVal TelList() As String, ByVal GroupID As Short, ByVal LoginName As String)
-        Dim text As String
+        Dim TelStr As String
         Try
             Dim I As Integer
             For I = 1 To MySystem.TelList.Length - 1
-                text = text & "," & TelList(I)
+                TelStr = TelStr & "," & TelList(I)
             Next I
         Catch ex As Exception
 

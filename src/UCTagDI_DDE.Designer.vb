@@ -22,8 +22,8 @@ Partial Class UCTagDI_DDE
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.lblConnstr = New System.Windows.Forms.Label
-        Me.lblPort = New System.Windows.Forms.Label
+        Me.lblOFFUnitName = New System.Windows.Forms.Label
+        Me.lblONUnitName = New System.Windows.Forms.Label
         Me.txtONUnitName = New System.Windows.Forms.TextBox
         Me.txtOFFUnitName = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
@@ -31,25 +31,25 @@ Partial Class UCTagDI_DDE
         Me.Label2 = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
-        'lblConnstr
+        'lblOFFUnitName
         '
-        Me.lblConnstr.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.lblConnstr.Location = New System.Drawing.Point(3, 64)
-        Me.lblConnstr.Name = "lblConnstr"
-        Me.lblConnstr.Size = New System.Drawing.Size(74, 13)
-        Me.lblConnstr.TabIndex = 38
-        Me.lblConnstr.Text = "OFF時訊息:"
-        Me.lblConnstr.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblOFFUnitName.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.lblOFFUnitName.Location = New System.Drawing.Point(3, 64)
+        Me.lblOFFUnitName.Name = "lblOFFUnitName"
+        Me.lblOFFUnitName.Size = New System.Drawing.Size(74, 13)
+        Me.lblOFFUnitName.TabIndex = 38
+        Me.lblOFFUnitName.Text = "OFF時訊息:"
+        Me.lblOFFUnitName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'lblPort
+        'lblONUnitName
         '
-        Me.lblPort.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
-        Me.lblPort.Location = New System.Drawing.Point(3, 38)
-        Me.lblPort.Name = "lblPort"
-        Me.lblPort.Size = New System.Drawing.Size(74, 13)
-        Me.lblPort.TabIndex = 37
-        Me.lblPort.Text = "ON時訊息:"
-        Me.lblPort.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lblONUnitName.Font = New System.Drawing.Font("新細明體", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
+        Me.lblONUnitName.Location = New System.Drawing.Point(3, 38)
+        Me.lblONUnitName.Name = "lblONUnitName"
+        Me.lblONUnitName.Size = New System.Drawing.Size(74, 13)
+        Me.lblONUnitName.TabIndex = 37
+        Me.lblONUnitName.Text = "ON時訊息:"
+        Me.lblONUnitName.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtONUnitName
         '
@@ -104,16 +104,16 @@ Partial Class UCTagDI_DDE
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.txtOFFUnitName)
         Me.Controls.Add(Me.txtONUnitName)
-        Me.Controls.Add(Me.lblConnstr)
-        Me.Controls.Add(Me.lblPort)
+        Me.Controls.Add(Me.lblOFFUnitName)
+        Me.Controls.Add(Me.lblONUnitName)
         Me.Name = "UCTagDI_DDE"
         Me.Size = New System.Drawing.Size(233, 143)
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents lblConnstr As System.Windows.Forms.Label
-    Friend WithEvents lblPort As System.Windows.Forms.Label
+    Friend WithEvents lblOFFUnitName As System.Windows.Forms.Label
+    Friend WithEvents lblONUnitName As System.Windows.Forms.Label
     Friend WithEvents txtONUnitName As System.Windows.Forms.TextBox
     Friend WithEvents txtOFFUnitName As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label

@@ -167,7 +167,7 @@ Public Class clsComSMS
             Threading.Thread.Sleep(1)
         Loop Until 1 = 0
     End Sub
-    Private Sub ClsSMS_PinChanged(ByVal sender As Object, ByVal e As System.IO.Ports.SerialPinChangedEventArgs) Handles MyBase.PinChanged
+    Private Sub clsComSMS_PinChanged(ByVal sender As Object, ByVal e As System.IO.Ports.SerialPinChangedEventArgs) Handles MyBase.PinChanged
         Dim CD As Boolean
         Try
             CD = Me.CtsHolding

@@ -15,14 +15,14 @@ Partial Public Class frmAlarmGroupSet_GSM
 
             For i = 0 To tmpData.Rows.Count - 1
 
-                Dim [CType] As CheckBox = New CheckBox
-                [CType].Size = New Size(86, 20)
-                With [CType]
+                Dim TelChk As CheckBox = New CheckBox
+                TelChk.Size = New Size(86, 20)
+                With TelChk
                     ' The TelList ID in the name lets the click handler find the box by key.
                     .Name = "TelChk" & tmpData.Rows(i).Item("id")
                     .Text = tmpData.Rows(i).Item("Name")
                 End With
-                flpTelChk.Controls.Add([CType])
+                flpTelChk.Controls.Add(TelChk)
             Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -38,7 +38,7 @@ Partial Public Class frmAlarmGroupSet_GSM
         End Try
     End Sub
 
-    Private Sub lbSMSGroupList_Click(sender As Object, e As EventArgs) Handles lbAlarmGroupList.Click
+    Private Sub lbAlarmGroupList_Click(sender As Object, e As EventArgs) Handles lbAlarmGroupList.Click
         Try
             Dim RC As CheckBox
             ' AlarmGroupList is 1-based and the list box is filled in the same order, hence the

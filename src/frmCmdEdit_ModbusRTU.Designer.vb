@@ -37,7 +37,7 @@ Partial Class frmCmdEdit_ModbusRTU
         Me.btnDel = New System.Windows.Forms.Button
         Me.txtSlaveID = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.cbDrvierName = New System.Windows.Forms.ComboBox
+        Me.cbDriverName = New System.Windows.Forms.ComboBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
@@ -180,15 +180,15 @@ Partial Class frmCmdEdit_ModbusRTU
         Me.Label1.Text = "SlaveID:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'cbDrvierName
+        'cbDriverName
         '
-        Me.cbDrvierName.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cbDrvierName.FormattingEnabled = True
-        Me.cbDrvierName.Items.AddRange(New Object() {"01(Coil Status 0xxxx)", "02(Input Status 1xxxx)", "03(Holding Register 4xxxx)", "04(Input Registers 3xxxx)"})
-        Me.cbDrvierName.Location = New System.Drawing.Point(353, 45)
-        Me.cbDrvierName.Name = "cbDrvierName"
-        Me.cbDrvierName.Size = New System.Drawing.Size(254, 20)
-        Me.cbDrvierName.TabIndex = 52
+        Me.cbDriverName.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbDriverName.FormattingEnabled = True
+        Me.cbDriverName.Items.AddRange(New Object() {"01(Coil Status 0xxxx)", "02(Input Status 1xxxx)", "03(Holding Register 4xxxx)", "04(Input Registers 3xxxx)"})
+        Me.cbDriverName.Location = New System.Drawing.Point(353, 45)
+        Me.cbDriverName.Name = "cbDriverName"
+        Me.cbDriverName.Size = New System.Drawing.Size(254, 20)
+        Me.cbDriverName.TabIndex = 52
         '
         'Label2
         '
@@ -262,7 +262,7 @@ Partial Class frmCmdEdit_ModbusRTU
         Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.Label4)
-        Me.Controls.Add(Me.cbDrvierName)
+        Me.Controls.Add(Me.cbDriverName)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.txtSlaveID)
         Me.Controls.Add(Me.Label1)
@@ -300,7 +300,7 @@ Partial Class frmCmdEdit_ModbusRTU
     Friend WithEvents btnDel As System.Windows.Forms.Button
     Friend WithEvents txtSlaveID As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cbDrvierName As System.Windows.Forms.ComboBox
+    Friend WithEvents cbDriverName As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label

@@ -13,7 +13,7 @@ Public Class frmCmdEdit_ModbusRTU
             Dim Data() As String = Split(SelRow("Commandstr"), ",")
             txtDescName.Text = SelRow("DescName")
             txtSlaveID.Text = CByte("&h" & Data(0))
-            cbDrvierName.SelectedValue = SelRow("DriverID")
+            cbDriverName.SelectedValue = SelRow("DriverID")
             ' Function codes 01 to 04 map to combo indexes 0 to 3, so the item order must not
             ' change.
             cbFunction.SelectedIndex = CByte(Data(1)) - 1
@@ -39,9 +39,9 @@ Public Class frmCmdEdit_ModbusRTU
 
             Dim DT_Temp As DataTable = Get_DataTableSys("select * from DriverList  order by ID")
 
-            cbDrvierName.DataSource = DT_Temp
-            cbDrvierName.DisplayMember = "Name"
-            cbDrvierName.ValueMember = "ID"
+            cbDriverName.DataSource = DT_Temp
+            cbDriverName.DisplayMember = "Name"
+            cbDriverName.ValueMember = "ID"
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try

@@ -62,7 +62,7 @@ Public Class frmDataTableEdit
             ' Single quotes are doubled so the list stays one SQL string literal.
             CommExcuteSys("update DataTable set TagStr='" & Replace(sTags, "'", "''") & "' where id=1")
             ChkTableField(0)
-            RebuildFiled()
+            RebuildField()
             ChkTableField(0)
             MsgBox("設定完成!", vbInformation)
         Catch ex As Exception
@@ -85,7 +85,7 @@ Public Class frmDataTableEdit
                     dgvTagList.Rows.Item(ii).DefaultCellStyle.ForeColor = Color.Black
                     If dgvTagList.Rows.Item(ii).Cells(1).Value = True Then
                         Try
-                            ' Must match the name RebuildFiled adds, e.g. ID 12 gives "Tag12_RV".
+                            ' Must match the name RebuildField adds, e.g. ID 12 gives "Tag12_RV".
                             ' A missing column returns Nothing.
                             If dt.Columns.Item("Tag" & dgvTagList.Rows.Item(ii).Cells("ID").Value & "_RV") IsNot Nothing Then
                                 dgvTagList.Rows.Item(ii).Cells("YN").Value = "OK"
@@ -108,12 +108,12 @@ Public Class frmDataTableEdit
 
     Private Sub btnRebuildField_Click(sender As Object, e As EventArgs) Handles btnRebuildField.Click
         btnRebuildField.Enabled = False
-        RebuildFiled()
+        RebuildField()
         ChkTableField(0)
         btnRebuildField.Enabled = True
     End Sub
 
-    Public Sub RebuildFiled()
+    Public Sub RebuildField()
         Dim ii As Integer
 
         Try

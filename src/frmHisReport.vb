@@ -63,8 +63,8 @@ Public Class frmHisReport
         ' than the previous report.
         Call rpview.Reset()
         Try
-            Dim CheckRTU() As RPTGroupType = GetCheckNode()
-            If CheckRTU Is Nothing Then Exit Sub
+            Dim SelGroup() As RPTGroupType = GetCheckNode()
+            If SelGroup Is Nothing Then Exit Sub
             '==========
             If rbMax.Checked Then
                 State = "Max"
@@ -76,10 +76,10 @@ Public Class frmHisReport
             '===================
             Dim sDate As String = Format(DTPSDate.Value, "yyyy/MM/dd HH:mm")
             eDate = Format(DTPEDate.Value, "yyyy/MM/dd HH:mm")
-            For i = 0 To CheckRTU.Length - 1
+            For i = 0 To SelGroup.Length - 1
                 ' Only the part of SelTag before the first "-" is used, and it is read as
                 ' comma-separated tag keys.
-                TagDescTmp = Split(Split(CheckRTU(i).SelTag, "-")(0), ",")
+                TagDescTmp = Split(Split(SelGroup(i).SelTag, "-")(0), ",")
                 If TagDesc Is Nothing Then
                     ReDim TagDesc(0 To TagDescTmp.Length - 1)
                     ReDim TagDescHH(0 To TagDescTmp.Length - 1)
@@ -105,7 +105,7 @@ Public Class frmHisReport
             End If
             Dim DBTable As String = "測點資料表"
             '==========
-            DT = GetHisValue(sDate, eDate, CheckRTU, State, cbRange.Text, DBTable)
+            DT = GetHisValue(sDate, eDate, SelGroup, State, cbRange.Text, DBTable)
             Select Case cbRptType.Text
                 Case "數值報表"
                     ' The value report takes six parameters, with HH and LL in slots 4 and 5. The

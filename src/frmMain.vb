@@ -126,7 +126,7 @@ Public Class frmMain
     ''' Cancelling the close keeps the form alive. It comes back only by double-clicking the tray
     ''' icon.
     ''' </summary>
-    Private Sub FrmMenu_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         e.Cancel = True
         Me.Hide()
     End Sub
@@ -135,7 +135,7 @@ Public Class frmMain
     ''' The form has no taskbar button (ShowInTaskbar is False), so a minimized window is hidden and
     ''' reached again from the tray.
     ''' </summary>
-    Private Sub frmMenu_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmMain_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If Me.WindowState = FormWindowState.Minimized Then
             Me.Hide()
         End If
@@ -146,7 +146,7 @@ Public Class frmMain
     ''' events already reach the status bar. The worker threads are background threads, so they
     ''' never keep the process alive on exit.
     ''' </summary>
-    Private Sub frmMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Set the title
         Me.Text = Me.Text & " V." & Application.ProductVersion & ":試用版"
         'Set Notify Icon TXT

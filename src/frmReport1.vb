@@ -12,7 +12,7 @@ Public Class frmReport1
     End Sub
     Public Sub Search()
         Dim AllDT As DataTable = Nothing
-        Dim ChartDT As DataTable
+        Dim YearDT As DataTable
         Dim SelDateS As String = ""
         Dim SDate As String = Format(DTPSDate.Value, "yyyy/MM/dd")
         Dim EDate As String = Format(DTPEDate.Value, "yyyy/MM/dd")
@@ -21,7 +21,7 @@ Public Class frmReport1
         Try
             rpView.Reset()
             Dim ParamStr As String = txtParam.Text
-            Dim ChartCounter, int As Integer
+            Dim StartYear, RptYear As Integer
             Dim StrTable As String
 
             If RadioButton1.Checked Then
@@ -36,36 +36,36 @@ Public Class frmReport1
                 rpView.LocalReport.LoadReportDefinition(GetCustomizedReportDefinition(Application.StartupPath & "\Report2.rdlc"))
             End If
 
-            ChartCounter = CDate(SDate).Year()
+            StartYear = CDate(SDate).Year()
             ' One history table per calendar year, e.g. 2023 to 2024 queries Events2023 then
             ' Events2024; if the end year is before the start year the loop never runs and the
             ' no-data message shows.
-            For int = ChartCounter To CDate(EDate).Year()
-                ChartDT = Nothing
+            For RptYear = StartYear To CDate(EDate).Year()
+                YearDT = Nothing
 
                 If ParamStr <> "" Then
                     If RadioButton1.Checked Then
                         ' Quotes are doubled to keep the filter inside the literal; LIKE wildcards
                         ' stay as typed. Events filter on State, alarms on Description.
-                        SelDateS = "Select * from " & StrTable & CStr(int) & " where recdate between '" & SDate & " 00:00' and '" & EDate & " 23:59' and State like '" & ParamStr.Replace("'", "''") & "' order by recdate,index "
+                        SelDateS = "Select * from " & StrTable & CStr(RptYear) & " where recdate between '" & SDate & " 00:00' and '" & EDate & " 23:59' and State like '" & ParamStr.Replace("'", "''") & "' order by recdate,index "
                     Else
-                        SelDateS = "Select * from " & StrTable & CStr(int) & " where recdate between '" & SDate & " 00:00' and '" & EDate & " 23:59' and Description like '" & ParamStr.Replace("'", "''") & "'  order by recdate,index "
+                        SelDateS = "Select * from " & StrTable & CStr(RptYear) & " where recdate between '" & SDate & " 00:00' and '" & EDate & " 23:59' and Description like '" & ParamStr.Replace("'", "''") & "'  order by recdate,index "
                     End If
                 Else
-                    SelDateS = "Select * from " & StrTable & CStr(int) & " where recdate between '" & SDate & " 00:00' and '" & EDate & " 23:59' order by recdate,index "
+                    SelDateS = "Select * from " & StrTable & CStr(RptYear) & " where recdate between '" & SDate & " 00:00' and '" & EDate & " 23:59' order by recdate,index "
                 End If
 
-                ChartDT = Get_DataTableHis(SelDateS, CStr(int))
-                If ChartDT IsNot Nothing Then
+                YearDT = Get_DataTableHis(SelDateS, CStr(RptYear))
+                If YearDT IsNot Nothing Then
                     ' The first non-empty year's table becomes the result and later years merge
                     ' into it.
                     If AllDT Is Nothing Then
-                        AllDT = ChartDT
+                        AllDT = YearDT
                     Else
-                        AllDT.Merge(ChartDT)
+                        AllDT.Merge(YearDT)
                     End If
                 End If
-            Next int
+            Next RptYear
 
             If AllDT IsNot Nothing AndAlso AllDT.Rows.Count > 0 Then
                 rs.Value = AllDT

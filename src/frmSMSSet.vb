@@ -1,7 +1,7 @@
 Public Class frmSMSSet
     Dim tmpUC As UCSMSSet
     Dim SelSMS As ISMS
-    Private Sub frmDriverSet_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSMSSet_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Dim tmpDT As DataTable
             tmpDT = Get_DataTableSys("select * from SMSList order by id")
@@ -22,7 +22,7 @@ Public Class frmSMSSet
         End Try
     End Sub
 
-    Private Sub cbDriverList_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbSMSList.SelectedIndexChanged
+    Private Sub cbSMSList_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbSMSList.SelectedIndexChanged
         Try
 
             SelSMS = SMSList(cbSMSList.SelectedValue)

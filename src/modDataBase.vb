@@ -260,15 +260,15 @@ Module modDataBase
 
         ' The events table is chosen by the current year and goes into whichever history database
         ' HisConn has open.
-        Dim TablaName As String = "Events" & Year(Now())
+        Dim TableName As String = "Events" & Year(Now())
         ' OleDb binds parameters by position, not by name, so the AddWithValue calls must follow
         ' the order of the VALUES list. The same holds for every parameterised command in this
         ' module.
-        Dim Cmd As New OleDbCommand("INSERT INTO " & TablaName & "(Recdate,msg,State,LoginName,remark)  VALUES (@Recdate,@msg,@State,@LoginName,@remark)", HisConn)
+        Dim Cmd As New OleDbCommand("INSERT INTO " & TableName & "(Recdate,msg,State,LoginName,remark)  VALUES (@Recdate,@msg,@State,@LoginName,@remark)", HisConn)
         Try
 
-            If ChkTable(TablaName) = False Then
-                CreateTable("Table_Events.sql", TablaName)
+            If ChkTable(TableName) = False Then
+                CreateTable("Table_Events.sql", TableName)
             End If
 
             If HisConn.State = ConnectionState.Closed Then HisConn.Open()
@@ -288,12 +288,12 @@ Module modDataBase
     Public Sub Record_Alarm(ByVal ID As Integer, ByVal HTime As Date, ByVal Desc As String, ByVal AlarmValue As String, ByVal AckUser As String, ByVal AckTime As String)
         ' The year comes from HTime, not the current time, so an alarm raised in December but
         ' logged in January goes to the earlier year's table.
-        Dim TablaName As String = "Alarms" & Year(HTime)
-        Dim Cmd As New OleDbCommand("INSERT INTO " & TablaName & "(ID,RecDate,ReTime,Description,AlarmValue,AckUser,AckTime)  VALUES (@ID,@RecDate,@ReTime,@Description,@AlarmValue,@AckUser,@AckTime)", HisConn)
+        Dim TableName As String = "Alarms" & Year(HTime)
+        Dim Cmd As New OleDbCommand("INSERT INTO " & TableName & "(ID,RecDate,ReTime,Description,AlarmValue,AckUser,AckTime)  VALUES (@ID,@RecDate,@ReTime,@Description,@AlarmValue,@AckUser,@AckTime)", HisConn)
         Try
-            If ChkTable(TablaName) = False Then
+            If ChkTable(TableName) = False Then
 
-                CreateTable("Table_Alarms.sql", TablaName)
+                CreateTable("Table_Alarms.sql", TableName)
 
             End If
             If HisConn.State = ConnectionState.Closed Then HisConn.Open()
@@ -320,12 +320,12 @@ Module modDataBase
     ''' left to the table's defaults.
     ''' </summary>
     Public Sub Record_AlarmH(ByVal ID As Integer, ByVal HTime As Date, ByVal Desc As String, ByVal AlarmValue As String)
-        Dim TablaName As String = "Alarms" & Year(HTime)
-        Dim Cmd As New OleDbCommand("INSERT INTO " & TablaName & "(ID,RecDate,Description,AlarmValue)  VALUES (@ID,@RecDate,@Description,@AlarmValue)", HisConn)
+        Dim TableName As String = "Alarms" & Year(HTime)
+        Dim Cmd As New OleDbCommand("INSERT INTO " & TableName & "(ID,RecDate,Description,AlarmValue)  VALUES (@ID,@RecDate,@Description,@AlarmValue)", HisConn)
         Try
-            If ChkTable(TablaName) = False Then
+            If ChkTable(TableName) = False Then
 
-                CreateTable("Table_Alarms.sql", TablaName)
+                CreateTable("Table_Alarms.sql", TableName)
 
             End If
             If HisConn.State = ConnectionState.Closed Then HisConn.Open()
@@ -413,12 +413,12 @@ Module modDataBase
                 Next
             Next
             For k = SDate.Year To EDate.Year
-                Dim tmerDTTableName As String = TableName & k
+                Dim YearTableName As String = TableName & k
 
 
                 ' Every yearly table is filtered by the full SDate to EDate range. The bounds use
                 ' the same yyyy/MM/dd HH:mm text that RecDataTable writes.
-                Dim SqlStr As String = "Select " & FieldsSql & " from " & tmerDTTableName & "  where  recdate between '" & Format(SDate, "yyyy/MM/dd HH:mm") & "' and '" & Format(EDate, "yyyy/MM/dd HH:mm") & "' " & GroupBy
+                Dim SqlStr As String = "Select " & FieldsSql & " from " & YearTableName & "  where  recdate between '" & Format(SDate, "yyyy/MM/dd HH:mm") & "' and '" & Format(EDate, "yyyy/MM/dd HH:mm") & "' " & GroupBy
                 ' The history file is named by the year alone, so year 2023 reads His\2023.mdb and
                 ' the table TableName & "2023". A missing file gives an empty table, not Nothing.
                 Dim tmpdt As DataTable = Get_DataTableHis(SqlStr, k)

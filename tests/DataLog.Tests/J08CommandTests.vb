@@ -47,7 +47,7 @@ Public Class J08CommandTests
             ' Another driver picked in the combo: the command stays with the driver its row names.
             Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
                                                               ProgramFixture.Pick(F, Idx)
-                                                              F.cbDrvierName.SelectedIndex = 1
+                                                              F.cbDriverName.SelectedIndex = 1
                                                               F.txtLength.Text = "6"
                                                               F.btnSave.PerformClick()
                                                           End Sub))
