@@ -106,7 +106,7 @@ Public Class clsComRTU
                             BytesReceived = BytesToRead
                             Call Read(ReceivedCollection(NowCmdID), 0, BytesToRead)
                             data = ReceivedCollection(NowCmdID)
-                            If ChkCRC16(data) = True AndAlso CommandCollection(NowCmdID)(1) = ReceivedCollection(NowCmdID)(1) AndAlso CommandCollection(NowCmdID)(1) = ReceivedCollection(NowCmdID)(1) Then
+                            If ChkCRC16(data) = True AndAlso CommandCollection(NowCmdID)(1) = ReceivedCollection(NowCmdID)(1) Then
                                 ' TagValue 0 marks the command as answered, and a timeout sets it
                                 ' to 1.
                                 If CommandState.Contains(NowCmdID) Then
@@ -252,7 +252,7 @@ ExitNow:
                             ' and 2 are used as they arrive.
                             If CommandCollection(CmdID)(1) = 3 Or CommandCollection(CmdID)(1) = 4 Then Array.Reverse(data)
                             Value = BitConverter.ToUInt16(data, 0)
-                            strbin = Convert.ToString(Value, 2).ToString.PadLeft(16, "0"c)
+                            strbin = Convert.ToString(Value, 2).PadLeft(16, "0"c)
                             ' Mid is 1-based and position 16 is bit 0, so Length selects bit index
                             ' Length, from 0 to 15.
                             tag.TagValue = Mid(strbin, 16 - tag.Length, 1)

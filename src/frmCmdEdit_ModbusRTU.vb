@@ -7,7 +7,6 @@ Public Class frmCmdEdit_ModbusRTU
     Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
         Try
             Dim SelRow As DataRowView = ListBox1.SelectedItem
-            SelRow = ListBox1.SelectedItem
             ' Commandstr holds six comma-separated hex bytes: slave, function, address high,
             ' address low, length high, length low.
             Dim Data() As String = Split(SelRow("Commandstr"), ",")

@@ -12,7 +12,6 @@ Public Class frmCmdEdit_OmronUDP
         Dim DRV As DataRowView
         Try
             DRV = ListBox1.SelectedItem
-            DRV = ListBox1.SelectedItem
             Dim strary() As String = Split(DRV("Commandstr"), ",")
             ' Any other area code leaves the combo box showing its previous choice.
             Select Case strary(12)

@@ -299,7 +299,7 @@ Public Class frmMain
     Sub RemoveTagList(ByVal index As Integer)
         Dim k As Short, SelTag As clsTag
         Try
-            SelTag = CType(Taglist(CStr(index)), clsTag)
+            SelTag = Taglist(CStr(index))
             ' Handlers are detached before the row is removed, so later events from this tag no
             ' longer touch the grid.
             RemoveHandler SelTag.TagValueChange, AddressOf ShowdgvTagList

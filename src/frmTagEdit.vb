@@ -39,7 +39,6 @@ Public Class frmTagEdit
 
             Dim tmpDataRow As DataRowView
             tmpDataRow = ListBox1.SelectedItem
-            tmpDataRow = ListBox1.SelectedItem
             ' Taglist is keyed by the row's index column as a string.
             SelTag = Taglist.Item(CStr(tmpDataRow("index")))
             lblTagValue.Text = SelTag.TagValue

@@ -49,8 +49,6 @@ Public Class frmTagEdit_DDE
         Try
             Dim SelRow As DataRowView
             SelRow = ListBox1.SelectedItem
-
-            SelRow = ListBox1.SelectedItem
             ' Assigning the WithEvents field moves the event hookup to the newly picked tag, so
             ' the previous tag no longer refreshes this form.
             SelTag = Taglist(CStr(SelRow.Item("index")))
