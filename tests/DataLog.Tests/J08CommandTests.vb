@@ -27,7 +27,7 @@ Public Class J08CommandTests
             Assert.Equal("01,04,00,0A,00,03", CommandStr(Idx))
             Dim Sent() As Byte = Driver.CommandCollection(Idx)
             Assert.Equal(New Byte() {1, 4, 0, 10, 0, 3}, Sent.Take(6).ToArray)
-            Assert.True(DataLog.modMosbus.ChkCRC16(Sent))
+            Assert.True(DataLog.modModbus.ChkCRC16(Sent))
 
             Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
                                                               ProgramFixture.Pick(F, Idx)

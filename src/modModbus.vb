@@ -1,4 +1,4 @@
-Module modMosbus
+Module modModbus
     Public ModbusType0 As New Collection
     Public ModbusType1 As New Collection
     Public ModbusType4 As New Collection
