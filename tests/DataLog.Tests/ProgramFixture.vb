@@ -24,7 +24,7 @@ Public Class ProgramFixture
         ' The tags the tests add go under one command, function 03 on registers 0 to 9.
         If SysRows("select * from CommandList").Rows.Count = 0 Then
             CmdEdit(Sub(F)
-                        Fill(F, "J00讀取", 3, 0, 10)
+                        Fill(F, "讀取命令", 3, 0, 10)
                         F.btnNew.PerformClick()
                     End Sub)
         End If

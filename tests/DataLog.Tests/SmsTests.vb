@@ -1,10 +1,10 @@
 Imports System.IO
 
 <Collection("Program")>
-Public Class J04SmsTests
+Public Class SmsTests
     <Fact>
     Public Sub QueuedMessageReachesTheModemDecodedAndIsLogged()
-        Dim Text As String = "J04簡訊" & Now.Ticks Mod 100000
+        Dim Text As String = "測試簡訊" & Now.Ticks Mod 100000
         DataLog.modSMS.MySMS.SendAlarmMsg(Text, "0912345678")
         Assert.True(ProgramFixture.WaitFor(Function() SmsCheck.Sent("+886912345678", Text), 30))
         Assert.True(ProgramFixture.WaitFor(Function() SmsCheck.Remarks("簡訊發送", "發送成功").Contains(Text & ",0912345678"), 10))
@@ -16,12 +16,12 @@ Public Class J04SmsTests
     ''' </summary>
     <Fact>
     Public Sub UnansweredModemLogsTheFailedStepAndRetries()
-        Dim Dir As String = Path.Combine(Path.GetTempPath, "J04Mute" & Process.GetCurrentProcess.Id)
+        Dim Dir As String = Path.Combine(Path.GetTempPath, "SmsMute" & Process.GetCurrentProcess.Id)
         Directory.CreateDirectory(Dir)
         Dim Pair = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & Dir & "/port pty,raw,echo=0,link=" & Dir & "/mute") With {.UseShellExecute = False})
         Try
             Assert.True(ProgramFixture.WaitFor(Function() File.Exists(Dir & "/port"), 5))
-            Dim Text As String = "J04無回應" & Now.Ticks Mod 100000
+            Dim Text As String = "簡訊無回應" & Now.Ticks Mod 100000
             Dim Mute As New DataLog.clsComSMS With {.Port = Dir & "/port"}
             Mute.Initial()
             Mute.SendAlarmMsg(Text, "0912345678")
@@ -34,7 +34,7 @@ Public Class J04SmsTests
     End Sub
 End Class
 
-''' <summary>What the GSM modem stand-in logged, and the program's events, for the J3, J4 and J12 tests.</summary>
+''' <summary>What the GSM modem stand-in logged, and the program's events, for the alarm, SMS and alarm group tests.</summary>
 Friend Module SmsCheck
     Function Sent(ByVal Number As String, ByVal Text As String) As Boolean
         Dim Log As String = Path.Combine(Application.StartupPath, "sms.log")

@@ -1,7 +1,7 @@
 Imports Mono.Data.Sqlite
 
 <Collection("Program")>
-Public Class J14J15ReportTests
+Public Class ReportTests
 
     ''' <summary>The report viewer's grid as lines of its cells joined by "|".</summary>
     Private Shared Function Shown(ByVal Viewer As Control) As List(Of String)
@@ -22,12 +22,12 @@ Public Class J14J15ReportTests
     Public Sub EventAndAlarmReportShowsRowsBetweenDatesAcrossYears()
         Dim Y As Integer = Now.Year
         ProgramFixture.OnUI(Sub()
-                                DataLog.modDataBase.RecordEvents("J14事件", "J14狀態", "", "")
+                                DataLog.modDataBase.RecordEvents("報表事件", "報表狀態", "", "")
                                 ' Last year's alarm goes to His\<last year>.mdb, as it would have then.
                                 DataLog.modDataBase.NowDBName = CStr(Y - 1)
-                                DataLog.modDataBase.Record_Alarm(1, New Date(Y - 1, 12, 31, 12, 0, 0), "J14舊警報", "99", Nothing, Nothing)
+                                DataLog.modDataBase.Record_Alarm(1, New Date(Y - 1, 12, 31, 12, 0, 0), "報表舊警報", "99", Nothing, Nothing)
                                 DataLog.modDataBase.NowDBName = CStr(Y)
-                                DataLog.modDataBase.Record_Alarm(1, Now, "J14新警報", "98", Nothing, Nothing)
+                                DataLog.modDataBase.Record_Alarm(1, Now, "報表新警報", "98", Nothing, Nothing)
                                 ProgramFixture.Main.事件警報記錄報表ToolStripMenuItem.PerformClick()
                             End Sub)
         Dim Rows As List(Of String) = Nothing, Line As String = "", Cols As List(Of String) = Nothing
@@ -46,17 +46,17 @@ Public Class J14J15ReportTests
 
         Assert.Empty(Search(True, Today, ""))
         Assert.Equal(Of String)({"RecDate", "Msg", "State", "LoginName", "Remark"}, Cols)
-        Assert.Contains(Rows, Function(r) r.Contains("|J14事件|J14狀態|"))
+        Assert.Contains(Rows, Function(r) r.Contains("|報表事件|報表狀態|"))
         Assert.Contains(Rows, Function(r) r.Contains("|系統狀態|啟動|"))
-        Search(True, Today, "J14%")
+        Search(True, Today, "報表%")
         Assert.NotEmpty(Rows)
-        Assert.All(Rows, Sub(r) Assert.Contains("|J14事件|J14狀態|", r))
-        Search(False, New Date(Y - 1, 12, 31), "J14%")
-        Assert.Contains("J14舊警報", Rows.First)
-        Assert.Contains("J14新警報", Rows.Last)
+        Assert.All(Rows, Sub(r) Assert.Contains("|報表事件|報表狀態|", r))
+        Search(False, New Date(Y - 1, 12, 31), "報表%")
+        Assert.Contains("報表舊警報", Rows.First)
+        Assert.Contains("報表新警報", Rows.Last)
         Assert.Equal(Of String)({"RecDate", "ReTime", "Description", "AlarmValue", "AckUser", "AckTime", "Remark"}, Cols)
         Assert.Equal("SelDate: " & (Y - 1) & "/12/31~" & Format(Today, "yyyy/MM/dd"), Line)
-        Assert.Equal("選擇日期範圍無資料!", Assert.Single(Search(False, Today, "J14無此警報")))
+        Assert.Equal("選擇日期範圍無資料!", Assert.Single(Search(False, Today, "報表無此警報")))
         Assert.Empty(Rows)
         ProgramFixture.OnUI(Sub() DataLog.My.MyProject.Forms.frmReport1.Close())
     End Sub
@@ -66,7 +66,7 @@ Public Class J14J15ReportTests
         ' Eleven logged tags make 22 columns when the table and all its tags are checked.
         Dim Tags As New List(Of DataLog.clsTag)
         For i = 1 To 11
-            Tags.Add(ProgramFixture.AddTag("J15測點" & i, "AI", CStr(100 + i), HH:=50 + i, LL:=i))
+            Tags.Add(ProgramFixture.AddTag("歷史測點" & i, "AI", CStr(100 + i), HH:=50 + i, LL:=i))
         Next
         Dim Ids = Tags.Select(Function(t) t.ID).ToList
         Try
@@ -123,11 +123,11 @@ Public Class J14J15ReportTests
                                     Tree.AddRange(Root.Nodes.Cast(Of TreeNode).Select(Function(n) n.ToolTipText & ":" & n.Text))
                                 End Sub)
             Assert.Equal("測點資料表", Tree(0))
-            Assert.Contains(Ids(0) & ":J15測點1", Tree)
+            Assert.Contains(Ids(0) & ":歷史測點1", Tree)
             Assert.Empty(Search("數值報表", "Avg", "5分", False))
             Assert.Equal(Of String)({"時間", "Value1", "Value2"}, Cols)
             Assert.Equal(Of String)({Bucket("yyyy/MM/dd HH:mm", 0, 4), Bucket("yyyy/MM/dd HH:mm", 5, 10)}, Rows)
-            Assert.Contains("FieldName: J15測點1, J15測點2", Line)
+            Assert.Contains("FieldName: 歷史測點1, 歷史測點2", Line)
             Assert.Contains("HH: 51, 52   ", Line)
             Assert.EndsWith("LL: 1, 2", Line)
             Search("趨勢圖報表", "Max", "10分", False)

@@ -1,5 +1,5 @@
 <Collection("Program")>
-Public Class J07J09J11SetTests
+Public Class SettingsTests
     ''' <summary>Opens 連線設定 from the menu, checks the panel, saves the given Timeout and PollTime.</summary>
     Private Function SetDriverTimes(ByVal Timeout As String, ByVal Poll As String) As List(Of String)
         Return ProgramFixture.OnUIMsg(Sub()
@@ -15,7 +15,7 @@ Public Class J07J09J11SetTests
     End Function
 
     <Fact>
-    Public Sub J07DriverSetShowsTheSerialSettingsAndSavesTimes()
+    Public Sub DriverSetShowsTheSerialSettingsAndSavesTimes()
         Try
             Assert.Equal({"設定完成"}, SetDriverTimes("1500", "400"))
             Dim Row = ProgramFixture.SysRows("select * from DriverList where ID=1").Rows(0)
@@ -39,7 +39,7 @@ Public Class J07J09J11SetTests
     End Function
 
     <Fact>
-    Public Sub J07PickingAnotherDriverSavesItAndSwitchesPolling()
+    Public Sub PickingAnotherDriverSavesItAndSwitchesPolling()
         Dim Before As DataLog.clsComRTU = DataLog.modSys.MyDriver
         Try
             Assert.Equal({"設定完成"}, PickDriver("ComRTU2"))
@@ -55,7 +55,7 @@ Public Class J07J09J11SetTests
     End Sub
 
     <Fact>
-    Public Sub J07ANonNumericTimeoutGivesAMessage()
+    Public Sub ANonNumericTimeoutGivesAMessage()
         Dim Msgs = SetDriverTimes("abc", "300")
         ProgramFixture.OnUI(Sub() DataLog.My.MyProject.Forms.frmDriverSet.Close())
         Assert.Equal(1, Msgs.Count)
@@ -76,7 +76,7 @@ Public Class J07J09J11SetTests
     End Function
 
     <Fact>
-    Public Sub J09SMSSetSavesSenderAndPort()
+    Public Sub SMSSetSavesSenderAndPort()
         Try
             Assert.Equal({"設定成功!"}, SetSMSPort("COM3", "COM2"))
             Assert.Equal("COM3", ProgramFixture.SysRows("select Port from SMSList where SMSType='GSM'").Rows(0)(0))
@@ -88,9 +88,9 @@ Public Class J07J09J11SetTests
     End Sub
 
     <Fact>
-    Public Sub J11TagEditAddsSavesAndDeletesAIAndDITags()
-        Dim AI = ProgramFixture.AddTag("J11類比", "AI", "3", HH:=80, LL:=5, DataType:="Int16")
-        Dim DI = ProgramFixture.AddTag("J11數位", "DI", "4", Bit:=2)
+    Public Sub TagEditAddsSavesAndDeletesAIAndDITags()
+        Dim AI = ProgramFixture.AddTag("設定類比", "AI", "3", HH:=80, LL:=5, DataType:="Int16")
+        Dim DI = ProgramFixture.AddTag("設定數位", "DI", "4", Bit:=2)
         Dim GridRow = Function(T As DataLog.clsTag)
                           Dim R As DataGridViewRow = Nothing
                           ProgramFixture.OnUI(Sub() R = ProgramFixture.Main.dgvTagList.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(g) CStr(g.Cells(0).Value) = T.ID))
@@ -130,9 +130,9 @@ Public Class J07J09J11SetTests
     End Sub
 
     <Fact>
-    Public Sub J11TagEditSavesTheSelectedRowsTagAndListsThisDriversTagsOnly()
-        Dim A = ProgramFixture.AddTag("J11甲", "AI", "5", HH:=80)
-        Dim B = ProgramFixture.AddTag("J11乙", "DI", "6", AlarmMode:="")
+    Public Sub TagEditSavesTheSelectedRowsTagAndListsThisDriversTagsOnly()
+        Dim A = ProgramFixture.AddTag("設定甲", "AI", "5", HH:=80)
+        Dim B = ProgramFixture.AddTag("設定乙", "DI", "6", AlarmMode:="")
         Dim OpenTagEdit = Function() As DataLog.frmTagEdit
                               ProgramFixture.Main.測點設定ToolStripMenuItem.PerformClick()
                               Return DataLog.My.MyProject.Forms.frmTagEdit

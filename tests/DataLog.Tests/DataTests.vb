@@ -1,10 +1,10 @@
 <Collection("Program")>
-Public Class J05J10J13DataTests
+Public Class DataTests
     Shared ReadOnly Y As Integer = Now.Year
 
     <Fact>
     Public Sub ClockRecordsLoggedTagValueInTheYearTable()
-        Dim Tag = ProgramFixture.AddTag("J05測點", "AI", "9000")
+        Dim Tag = ProgramFixture.AddTag("記錄測點", "AI", "9000")
         Try
             ProgramFixture.SetLogged({Tag.ID}, True)
             ' The clock thread calls RecDataTable through NowTimeChange; minute 0 is in every cycle.
@@ -22,7 +22,7 @@ Public Class J05J10J13DataTests
 
     <Fact>
     Public Sub RecordSettingsCheckCycleRangeSaveCycleAndAddTagColumn()
-        Dim Tag = ProgramFixture.AddTag("J10測點", "AI", "9001")
+        Dim Tag = ProgramFixture.AddTag("週期測點", "AI", "9001")
         Dim Status As New List(Of String)
         Try
             Dim Msgs = ProgramFixture.OnUIMsg(Sub()
@@ -62,7 +62,7 @@ Public Class J05J10J13DataTests
                 Dim F = Application.OpenForms.OfType(Of DataLog.frmEditTelList).First
                 Loaded.Add(F.Controls("txtName30").Text & "|" & F.Controls("txtTel30").Text)
                 If Edit Then
-                    F.Controls("txtName30").Text = "J13王小明"
+                    F.Controls("txtName30").Text = "王小明"
                     F.Controls("txtTel30").Text = "0987654321"
                     F.btnTelSet.PerformClick()
                 End If
@@ -71,9 +71,9 @@ Public Class J05J10J13DataTests
         Try
             Assert.Equal({"設定完成!"}, Open(True))
             Assert.Equal(30, ProgramFixture.SysRows("select * from TelList").Rows.Count)
-            Assert.Equal("J13王小明|0987654321", String.Join("|", ProgramFixture.SysRows("select Name,Tel from TelList where ID=30").Rows(0).ItemArray))
+            Assert.Equal("王小明|0987654321", String.Join("|", ProgramFixture.SysRows("select Name,Tel from TelList where ID=30").Rows(0).ItemArray))
             Open(False)
-            Assert.Equal({"|", "J13王小明|0987654321"}, Loaded)
+            Assert.Equal({"|", "王小明|0987654321"}, Loaded)
         Finally
             DataLog.modDataBase.CommExcuteSys("update TelList set Name='',Tel='' where ID=30")
         End Try

@@ -1,10 +1,10 @@
 <Collection("Program")>
-Public Class J12AlarmGroupTests
+Public Class AlarmGroupTests
     <Fact>
     Public Sub NamePhonesAndAlarmsAreSavedAndLoggedAndTheTestSmsIsSent()
-        Dim Tag = ProgramFixture.AddTag("J12警報", "AI", "91")
+        Dim Tag = ProgramFixture.AddTag("群組警報", "AI", "91")
         Dim Group As DataLog.clsAlarmGroup = DataLog.modAlarmGroup.AlarmGroupList(1)
-        Dim OldName As String = Group.GroupName, Name As String = "J12群組" & Now.Ticks Mod 100000
+        Dim OldName As String = Group.GroupName, Name As String = "測試群組" & Now.Ticks Mod 100000
         Dim F As DataLog.frmAlarmGroupSet_GSM = Nothing
         Try
             Dim Msgs = ProgramFixture.OnUIMsg(Sub()
@@ -49,7 +49,7 @@ Public Class J12AlarmGroupTests
     ''' <summary>A tag deleted in 測點設定 while 警報群組設定 is open, then ticked and saved there.</summary>
     <Fact>
     Public Sub SavingADeletedTagIsReportedNotShownAsDone()
-        Dim Tag = ProgramFixture.AddTag("J12刪除", "AI", "92")
+        Dim Tag = ProgramFixture.AddTag("群組刪除", "AI", "92")
         Dim F As DataLog.frmAlarmGroupSet_GSM = Nothing
         ProgramFixture.OnUIMsg(Sub()
                                    ProgramFixture.Main.ToolStripMenuItem1.PerformClick()

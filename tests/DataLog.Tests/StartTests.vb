@@ -2,7 +2,7 @@ Imports System.IO
 Imports Mono.Data.Sqlite
 
 <Collection("Program")>
-Public Class J01StartTests
+Public Class StartTests
     <Fact>
     Public Sub StartLoadsSettingsAndShowsTheMainWindow()
         Dim Main = ProgramFixture.Main

@@ -1,10 +1,10 @@
 Imports System.Reflection
 
 <Collection("Program")>
-Public Class J06J16MainWindowTests
+Public Class MainWindowTests
     <Fact>
     Public Sub ValueTypedIntoTheGridReachesTheTagAndItsAlarmCheck()
-        Dim Tag = ProgramFixture.AddTag("J06手動值", "AI", "0", HH:=50, LL:=10, AlarmYN:=True)
+        Dim Tag = ProgramFixture.AddTag("手動值", "AI", "0", HH:=50, LL:=10, AlarmYN:=True)
         Try
             ProgramFixture.OnUI(Sub()
                                     Dim Grid = ProgramFixture.Main.dgvTagList

@@ -1,7 +1,7 @@
 Imports System.IO
 
 <Collection("Program")>
-Public Class J02PollTests
+Public Class PollTests
     Shared ReadOnly RegFile As String = Path.Combine(Application.StartupPath, "registers.txt")
 
     Private Shared Function Status() As String
@@ -20,8 +20,8 @@ Public Class J02PollTests
         File.WriteAllLines(RegFile, {"7=1234", "8=5"})
         Dim AI As DataLog.clsTag = Nothing, DI As DataLog.clsTag = Nothing, Idx As String = Nothing
         Try
-            AI = ProgramFixture.AddTag("J02類比", "AI", "7")
-            DI = ProgramFixture.AddTag("J02數位", "DI", "8", Bit:=2)
+            AI = ProgramFixture.AddTag("輪詢類比", "AI", "7")
+            DI = ProgramFixture.AddTag("輪詢數位", "DI", "8", Bit:=2)
             Dim Cell = Function(T As DataLog.clsTag)
                            Dim V As Object = Nothing
                            ProgramFixture.OnUI(Sub() V = ProgramFixture.Main.dgvTagList.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = T.ID).Cells(10).Value)
@@ -33,7 +33,7 @@ Public Class J02PollTests
             File.WriteAllLines(RegFile, {"7=4321", "8=0"})
             Assert.True(ProgramFixture.WaitFor(Function() AI.TagValue = "4321" AndAlso DI.TagValue = "0" AndAlso Cell(AI) = "4321", 10))
             Assert.Equal({"新增完成!"}, ProgramFixture.CmdEdit(Sub(F)
-                                                 ProgramFixture.Fill(F, "J02過長", 3, 0, 200)
+                                                 ProgramFixture.Fill(F, "輪詢過長", 3, 0, 200)
                                                  F.btnNew.PerformClick()
                                                  Idx = F.lblCmdID.Text
                                              End Sub))

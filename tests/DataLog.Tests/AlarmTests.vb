@@ -1,5 +1,5 @@
 <Collection("Program")>
-Public Class J03AlarmTests
+Public Class AlarmTests
     ''' <summary>
     ''' A tag in alarm group 1, whose phone entry is TelList 1: a typed value beyond HH raises the
     ''' alarm after its delay and a value back in range clears it. Register 90 is read by no
@@ -7,7 +7,7 @@ Public Class J03AlarmTests
     ''' </summary>
     <Fact>
     Public Sub AlarmTurnsTheRowRedRecordsItAndSendsTheGroupSms()
-        Dim Desc As String = "J03警報" & Now.Ticks Mod 100000
+        Dim Desc As String = "測試警報" & Now.Ticks Mod 100000
         Dim Tag = ProgramFixture.AddTag(Desc, "AI", "90", HH:=50, LL:=-1, AlarmYN:=True, SMSYN:=True, Delay:=1)
         SmsCheck.SetTel(1, "0912345678")
         DataLog.modAlarmGroup.SaveAlarmGroupTel(1, ",1", "")

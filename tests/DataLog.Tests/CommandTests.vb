@@ -1,5 +1,5 @@
 <Collection("Program")>
-Public Class J08CommandTests
+Public Class CommandTests
     Private Shared Function Rows() As DataTable
         Return ProgramFixture.SysRows("select * from CommandList order by [Index]")
     End Function
@@ -16,7 +16,7 @@ Public Class J08CommandTests
             ' The trial takes 2 commands in all; the third gets the trial message.
             Do While Rows.Rows.Count < 2
                 Assert.Equal({"新增完成!"}, ProgramFixture.CmdEdit(Sub(F)
-                                                                  ProgramFixture.Fill(F, "J08命令", 4, 10, 3)
+                                                                  ProgramFixture.Fill(F, "測試命令", 4, 10, 3)
                                                                   F.btnNew.PerformClick()
                                                                   Added.Add(F.lblCmdID.Text)
                                                               End Sub))
@@ -31,7 +31,7 @@ Public Class J08CommandTests
 
             Assert.Equal({"儲存完成!"}, ProgramFixture.CmdEdit(Sub(F)
                                                               ProgramFixture.Pick(F, Idx)
-                                                              Assert.Equal({"J08命令", "10", "3"}, {F.txtDescName.Text, F.txtAddress.Text, F.txtLength.Text})
+                                                              Assert.Equal({"測試命令", "10", "3"}, {F.txtDescName.Text, F.txtAddress.Text, F.txtLength.Text})
                                                               F.txtSlaveID.Text = "16"
                                                               F.txtAddress.Text = "300"
                                                               F.txtLength.Text = "5"
@@ -77,7 +77,7 @@ Public Class J08CommandTests
     Public Sub NewWithNoFunctionPickedTakesTheFirstFunction()
         Dim Idx As String = Nothing
         Assert.Equal({"新增完成!"}, ProgramFixture.CmdEdit(Sub(F)
-                                                          F.txtDescName.Text = "J08預設"
+                                                          F.txtDescName.Text = "預設命令"
                                                           F.txtSlaveID.Text = "1"
                                                           F.txtAddress.Text = "0"
                                                           F.txtLength.Text = "8"
